@@ -258,6 +258,10 @@ namespace wcl {
         [System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
         [System.Runtime.InteropServices.DispIdAttribute(203)]
         public virtual extern void Disconnect();
+        
+        public virtual extern event IwclClientXEvents_OnDataEventHandler OnData;
+        public virtual extern event IwclClientXEvents_OnConnectEventHandler OnConnect;
+        public virtual extern event IwclClientXEvents_OnDisconnectEventHandler OnDisconnect;
     }
     
     /// <summary>
@@ -509,6 +513,18 @@ namespace wcl {
         [System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
         [System.Runtime.InteropServices.DispIdAttribute(221)]
         public virtual extern int SetPath([System.Runtime.InteropServices.InAttribute()] [System.Runtime.InteropServices.MarshalAsAttribute(System.Runtime.InteropServices.UnmanagedType.BStr)] string ObjectName);
+        
+        public virtual extern event IwclFTPClientXEvents_OnOBEXProgressEventHandler OnOBEXProgress;
+        public virtual extern event IwclFTPClientXEvents_OnOBEXPutCompleteEventHandler OnOBEXPutComplete;
+        public virtual extern event IwclFTPClientXEvents_OnOBEXDisconnectEventHandler OnOBEXDisconnect;
+        public virtual extern event IwclFTPClientXEvents_OnOBEXConnectEventHandler OnOBEXConnect;
+        public virtual extern event IwclFTPClientXEvents_OnConnectEventHandler OnConnect;
+        public virtual extern event IwclFTPClientXEvents_OnDisconnectEventHandler OnDisconnect;
+        public virtual extern event IwclFTPClientXEvents_OnOBEXDeleteCompleteEventHandler OnOBEXDeleteComplete;
+        public virtual extern event IwclFTPClientXEvents_OnOBEXDirCompleteEventHandler OnOBEXDirComplete;
+        public virtual extern event IwclFTPClientXEvents_OnOBEXGetCompleteEventHandler OnOBEXGetComplete;
+        public virtual extern event IwclFTPClientXEvents_OnOBEXMakeDirCompleteEventHandler OnOBEXMakeDirComplete;
+        public virtual extern event IwclFTPClientXEvents_OnOBEXSetPathCompleteEventHandler OnOBEXSetPathComplete;
     }
     
     /// <summary>
@@ -630,6 +646,9 @@ namespace wcl {
         [System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
         [System.Runtime.InteropServices.DispIdAttribute(202)]
         public virtual extern int Terminate();
+        
+        public virtual extern event IwclIrDADiscoveryXEvents_OnCompleteEventHandler OnComplete;
+        public virtual extern event IwclIrDADiscoveryXEvents_OnStartedEventHandler OnStarted;
     }
     
     /// <summary>
@@ -724,6 +743,14 @@ namespace wcl {
         [System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
         [System.Runtime.InteropServices.DispIdAttribute(217)]
         public virtual extern int Get([System.Runtime.InteropServices.InAttribute()] [System.Runtime.InteropServices.MarshalAsAttribute(System.Runtime.InteropServices.UnmanagedType.BStr)] string ObjectName, [System.Runtime.InteropServices.InAttribute()] [System.Runtime.InteropServices.DefaultParameterValueAttribute("")] [System.Runtime.InteropServices.MarshalAsAttribute(System.Runtime.InteropServices.UnmanagedType.BStr)] string MIME);
+        
+        public virtual extern event IwclOPPClientXEvents_OnOBEXProgressEventHandler OnOBEXProgress;
+        public virtual extern event IwclOPPClientXEvents_OnOBEXPutCompleteEventHandler OnOBEXPutComplete;
+        public virtual extern event IwclOPPClientXEvents_OnOBEXDisconnectEventHandler OnOBEXDisconnect;
+        public virtual extern event IwclOPPClientXEvents_OnOBEXConnectEventHandler OnOBEXConnect;
+        public virtual extern event IwclOPPClientXEvents_OnConnectEventHandler OnConnect;
+        public virtual extern event IwclOPPClientXEvents_OnDisconnectEventHandler OnDisconnect;
+        public virtual extern event IwclOPPClientXEvents_OnOBEXGetCompleteEventHandler OnOBEXGetComplete;
     }
     
     /// <summary>
@@ -801,6 +828,11 @@ namespace wcl {
         [System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
         [System.Runtime.InteropServices.DispIdAttribute(203)]
         public virtual extern void StopMonitoring();
+        
+        public virtual extern event IwclSerialDiscoveryXEvents_OnStartedEventHandler OnStarted;
+        public virtual extern event IwclSerialDiscoveryXEvents_OnStoppedEventHandler OnStopped;
+        public virtual extern event IwclSerialDiscoveryXEvents_OnDeviceFoundEventHandler OnDeviceFound;
+        public virtual extern event IwclSerialDiscoveryXEvents_OnDeviceLostEventHandler OnDeviceLost;
     }
     
     /// <summary>

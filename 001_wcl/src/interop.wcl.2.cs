@@ -170,6 +170,9 @@ namespace wcl
     [DispId(208), MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
     [return: MarshalAs(UnmanagedType.BStr)]
     public extern virtual string GetErrorMessage([In] int Error);
+    public extern virtual event IwclAPIXEvents_AfterLoadEventHandler AfterLoad;
+    public extern virtual event IwclAPIXEvents_AfterUnloadEventHandler AfterUnload;
+    public extern virtual event IwclAPIXEvents_OnChangedEventHandler OnChanged;
   }
 
   /// <summary>
@@ -263,6 +266,8 @@ namespace wcl
     public extern virtual int EnumRadios([In, Out, MarshalAs(UnmanagedType.Interface)] ref wclBluetoothRadiosX Radios);
     [DispId(203), MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
     public extern virtual int Terminate();
+    public extern virtual event IwclBluetoothDiscoveryXEvents_OnDiscoveryCompleteEventHandler OnDiscoveryComplete;
+    public extern virtual event IwclBluetoothDiscoveryXEvents_OnDiscoveryStartedEventHandler OnDiscoveryStarted;
   }
 
   [ComImport, TypeLibType(2), ClassInterface(ClassInterfaceType.None), Guid("EC242A06-CC98-4F27-96F5-0855EFDBEA76")]

@@ -195,6 +195,11 @@ namespace wcl
         [DispId(204)]
         [return: MarshalAs(UnmanagedType.BStr)]
         public virtual extern string StringFromReason([In()] int Reason);
+        
+        public virtual extern event IwclWiFiManagerXEvents_OnClosedEventHandler OnClosed;
+        public virtual extern event IwclWiFiManagerXEvents_OnOpenedEventHandler OnOpened;
+        public virtual extern event IwclWiFiManagerXEvents_OnConnectedEventHandler OnConnected;
+        public virtual extern event IwclWiFiManagerXEvents_OnDisconnectedEventHandler OnDisconnected;
     }
     
     /// <summary>

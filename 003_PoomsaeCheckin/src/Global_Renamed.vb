@@ -43,6 +43,7 @@ Module Global_Renamed
     Public tiende_pauzeseconden As Integer
     Public tiende_minuteseconden As Integer
     Public Valrenia_Connected As Integer
+    Public Taekoplan_Connected As Integer
     ''' <summary>
     ''' Eight entries, indices 0 to 7.
     ''' </summary>

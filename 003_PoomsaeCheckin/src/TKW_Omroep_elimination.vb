@@ -221,7 +221,7 @@ Friend Class TKW_Omroep_elimination
                                 hoofdrondenaam = "Semi final"
                             ElseIf rondenaam = "F" Then
                                 hoofdrondenaam = "Final"
-                            ElseIf Left(rondenaam, 1) = "R" Then
+                            ElseIf Strings.Left(rondenaam, 1) = "R" Then
                                 hoofdrondenaam = "Preliminary"
                             End If
 

@@ -62,6 +62,13 @@ Namespace My.Resources
             End Get
         End Property
         
+        Friend ReadOnly Property BUDOSCORE_Transparent() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("BUDOSCORE_Transparent", resourceCulture)
+                Return CType(obj,System.Drawing.Bitmap)
+            End Get
+        End Property
+        
         Friend ReadOnly Property circle_green1() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("circle_green1", resourceCulture)
