@@ -3,14 +3,6 @@ Imports Telerik.WinControls.UI.Docking
 
 Public Class MainTests
 
-    ''' <summary>Opens TKW_Main as ValidateLicense does behind a valid licence, on fresh settings.</summary>
-    Friend Shared Sub OpenMain()
-        File.Delete(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "PoomsaeCheckin.xml"))
-        Firststart = True
-        Poomsae_Checkin.My.MyProject.Forms.TKW_Main.Show()
-        Pump(300)
-    End Sub
-
     ' J2: the main window reads its settings file, shows the version, fills the forms list and
     ' floats Setup in the dock.
     <Fact>

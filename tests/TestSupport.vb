@@ -122,3 +122,51 @@ Public Class DataDir
         End Using
     End Function
 End Class
+
+''' <summary>
+''' Drives the program as its user does: the main window behind the licence check, then Setup.
+''' </summary>
+Public Module Program
+    ''' <summary>
+    ''' Closes what an earlier test left open, removes the settings file and opens TKW_Main as
+    ''' ValidateLicense does behind a valid licence.
+    ''' </summary>
+    Public Sub OpenMain()
+        For Each f In Application.OpenForms.Cast(Of Form).Reverse().ToList()
+            f.Close()
+        Next
+        Pump(100)
+        File.Delete(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "PoomsaeCheckin.xml"))
+        Poomsae_Checkin.Firststart = True
+        Poomsae_Checkin.My.MyProject.Forms.TKW_Main.Show()
+        Pump(300)
+    End Sub
+
+    Public ReadOnly Property Setup As Poomsae_Checkin.TKW_Setup1
+        Get
+            Return Poomsae_Checkin.My.MyProject.Forms.TKW_Setup1
+        End Get
+    End Property
+
+    ''' <summary>Types the data directory into Setup and clicks Apply.</summary>
+    Public Sub ApplyDataDir(folder As String)
+        Setup.txtDatadir.Value = folder
+        Setup.cmdToepassen.PerformClick()
+        Pump(100)
+    End Sub
+
+    ''' <summary>
+    ''' Opens the main window, applies the data directory, chooses the tournament and the category
+    ''' group and clicks Settings Ok.
+    ''' </summary>
+    Public Sub SetupOk(folder As String, toernooiid As Integer, Optional catgroupIndex As Integer = 0)
+        OpenMain()
+        ApplyDataDir(folder)
+        With Setup.cmbToernooi
+            .SelectedIndex = .Items.IndexOf(.Items.Cast(Of Telerik.WinControls.UI.RadListDataItem).First(Function(i) i.Value = toernooiid))
+        End With
+        Setup.cmbCategorygroup.SelectedIndex = catgroupIndex
+        Setup.cmdSetup.PerformClick()
+        Pump(300)
+    End Sub
+End Module
