@@ -96,20 +96,15 @@ Public Class DataDir
 
     ''' <summary>Runs SQL with its values as parameters on a database file of the folder.</summary>
     Public Sub Exec(file As String, sql As String, ParamArray values As Object())
-        Using c As New SqliteConnection("Data Source=" & Path.Combine(Folder, file))
-            c.Open()
-            Using cmd = c.CreateCommand()
-                cmd.CommandText = sql
-                For Each v In values
-                    cmd.Parameters.Add(New SqliteParameter() With {.Value = v})
-                Next
-                cmd.ExecuteNonQuery()
-            End Using
-        End Using
+        RunSql(file, sql, values, Function(cmd) cmd.ExecuteNonQuery())
     End Sub
 
     ''' <summary>The first column of the first row of a query.</summary>
     Public Function Scalar(file As String, sql As String, ParamArray values As Object()) As Object
+        Return RunSql(file, sql, values, Function(cmd) cmd.ExecuteScalar())
+    End Function
+
+    Private Function RunSql(file As String, sql As String, values As Object(), execute As Func(Of SqliteCommand, Object)) As Object
         Using c As New SqliteConnection("Data Source=" & Path.Combine(Folder, file))
             c.Open()
             Using cmd = c.CreateCommand()
@@ -117,7 +112,7 @@ Public Class DataDir
                 For Each v In values
                     cmd.Parameters.Add(New SqliteParameter() With {.Value = v})
                 Next
-                Return cmd.ExecuteScalar()
+                Return execute(cmd)
             End Using
         End Using
     End Function

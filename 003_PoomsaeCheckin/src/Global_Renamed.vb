@@ -248,7 +248,7 @@ Module Global_Renamed
     Public haalscore As Integer
     Public special_blue As Boolean
     Public special_red As Boolean
-    Public defaultveld As Integer
+    Public defaultveld As Integer = 1
     Public Versie As String
     Public Splitindicator(100) As String
     Public SplitAanduiding As String = ""

@@ -235,10 +235,11 @@ Friend Class TKW_Omroep_elimination
                                 End If
                             End If
 
+                            blokkade = .Fields("blokkade").Value
                             If blokkade = -1 Then
                                 FrameFight.Item(tel).BackColor = System.Drawing.ColorTranslator.FromOle(&H80FF00)
                             ElseIf blokkade = 0 Then
-                                FrameFight.Item(tel).BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
+                                FrameFight.Item(tel).BackColor = System.Drawing.SystemColors.Control ' FromOle(&H8000000F); Mono's FromOle ignores system colours
                             End If
 
                             ' Competitor 2's results are read only inside this branch. When ID1

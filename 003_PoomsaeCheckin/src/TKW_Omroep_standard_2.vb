@@ -240,7 +240,7 @@ Public Class TKW_Omroep_standard_2
                                         ' "00012345". A fresh prefix per load stops a new photo
                                         ' from writing over a file that an earlier Image.FromFile
                                         ' may still hold open.
-                                        TempFile = Microsoft.VisualBasic.Right(Int((100000000 * Rnd()) + 1) + 100000000, 8)
+                                        TempFile = Microsoft.VisualBasic.Right(CLng(Int((100000000 * Rnd()) + 1)) + 100000000, 8)
                                         ok = CreateFileFromPicture(yourFotoRecordset.Fields("fotodata"), My.Application.Info.DirectoryPath & "\tmp\" & TempFile & yourFotoRecordset.Fields("fotonaam").Value)
                                         If ok Then
                                             ' A photo that cannot be decoded leaves the panel's

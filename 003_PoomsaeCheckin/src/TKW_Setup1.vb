@@ -171,6 +171,7 @@ igvelden:       ds_main.MoveNext()
                 ' Combined type: the Elimination menu is shown only if toernooiindex has rows for
                 ' defaultveld. The Cutoff menu is shown only if that court has standard pools
                 ' (poomsaetype 0).
+                OpenTournamentdatabase()
                 rs = db_toernooi.OpenRecordset(SQL, DAO.RecordsetTypeEnum.dbOpenDynaset)
                 TKW_Main.miElimination.Visibility = (IIf(rs.Fields("aantal").Value > 0, Telerik.WinControls.ElementVisibility.Visible, Telerik.WinControls.ElementVisibility.Collapsed))
                 rs.Close()
@@ -178,6 +179,7 @@ igvelden:       ds_main.MoveNext()
                 rs = db_toernooi.OpenRecordset(SQL, DAO.RecordsetTypeEnum.dbOpenDynaset)
                 TKW_Main.miCutoff.Visibility = (IIf(rs.Fields("aantal").Value > 0, Telerik.WinControls.ElementVisibility.Visible, Telerik.WinControls.ElementVisibility.Collapsed))
                 rs.Close()
+                CloseTournamentDatabase()
             End If
         End If
         SetupCompleted = True

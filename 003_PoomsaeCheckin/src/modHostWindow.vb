@@ -186,7 +186,6 @@ Module ImageInfo
     ''' </summary>
     Public Function ReadImageInfo(ByRef sFileName As String) As System.Drawing.Size
         Dim achBuf(BUFFERSIZE) As Byte
-        Dim iUnit As Integer          '// input unit number for file
         Dim i As Integer             '// file index
 
         m_width = 0
@@ -197,11 +196,10 @@ Module ImageInfo
         '//------------------
         '// Read in the file.
         '//------------------
-        iUnit = FreeFile()
-        FileOpen(iUnit, sFileName, OpenMode.Binary)
-        ' VB file positions are one-based, so position 1 reads from the first byte.
-        FileGet(iUnit, achBuf, 1)
-        FileClose(iUnit)
+        ' A file shorter than the buffer leaves the rest 0 (Mono's FileGet throws on it instead).
+        Using file As IO.FileStream = IO.File.OpenRead(sFileName)
+            file.Read(achBuf, 0, achBuf.Length)
+        End Using
 
         '//-----------------------------
         '// Test for each of the image types

@@ -69,10 +69,14 @@ namespace Telerik.WinControls.UI.Docking
         public RootRadElement RootElement => new RootRadElement(this);
         public T GetService<T>() where T : class => dragDropService as T;
 
-        /// <summary>Shows the window in a new floating window at the bounds and lists it as Floating.</summary>
+        /// <summary>
+        /// Shows the window in a new floating window at the bounds and lists it as Floating. The
+        /// floating window closes with the dock's form (Mono leaves owned forms open).
+        /// </summary>
         public void FloatWindow(DockWindow window, Rectangle bounds)
         {
             var floating = new FloatingWindow { Bounds = bounds, Text = window.Text, Owner = FindForm() };
+            if (floating.Owner != null) floating.Owner.FormClosed += (s, e) => { if (!floating.IsDisposed) floating.Close(); };
             window.Dock = DockStyle.Fill;
             floating.Controls.Add(window);
             window.DockManager = this;
@@ -157,15 +161,14 @@ namespace Telerik.WinControls.UI.Docking
         /// <summary>
         /// A form that was an MDI child can only be hosted without its MdiParent. Mono then leaves
         /// the form's MDI window manager subscribed to its events, whose handlers fail without an
-        /// MdiParent, so they are taken off.
+        /// MdiParent (already while it is cleared), so they are taken off first.
         /// </summary>
         static void ClearMdiParent(Form form)
         {
             if (form.MdiParent == null) return;
             var flags = BindingFlags.NonPublic | BindingFlags.Instance;
             var manager = typeof(Form).GetField("window_manager", flags)?.GetValue(form);
-            form.MdiParent = null;
-            if (manager == null) return;
+            if (manager == null) { form.MdiParent = null; return; }
             EventHandler Handler(string name) => (EventHandler)Delegate.CreateDelegate(typeof(EventHandler), manager, manager.GetType().GetMethod(name, flags));
             form.SizeChanged -= Handler("FormSizeChangedHandler");
             form.LocationChanged -= Handler("FormLocationChangedHandler");
@@ -174,6 +177,7 @@ namespace Telerik.WinControls.UI.Docking
 #pragma warning disable 618
             form.Closed -= Handler("FormClosed");
 #pragma warning restore 618
+            form.MdiParent = null;
         }
     }
 }
