@@ -94,7 +94,6 @@ Public Class FightTests
         Ui.Run(Sub()
                    defaultveld = 1
                    Assert.Empty(AnswerMessageBoxes(DialogResult.OK, Sub() SetupOk(d.Folder, 2, 0)))
-                   Dim main = Poomsae_Checkin.My.MyProject.Forms.TKW_Main
                    main.miCutoff.PerformClick()
                    Pump(300)
                    Poomsae_Checkin.My.MyProject.Forms.tkw_tijdplanning_poomsae.btnCourt2.PerformClick()

@@ -9,7 +9,6 @@ Public Class MainTests
     Public Sub MainWindowOpensWithVersionFormsListAndSetupFloating()
         Ui.Run(Sub()
                    OpenMain()
-                   Dim main = Poomsae_Checkin.My.MyProject.Forms.TKW_Main
                    Assert.EndsWith("\PoomsaeCheckin.xml", Inifile.Name)
                    Assert.Equal("TaekoPlan Poomsae Checkin " & softwareversie, main.Text)
                    Assert.Equal("(17) Ilyo", poomsee(17))
@@ -19,12 +18,6 @@ Public Class MainTests
                    main.Close()
                End Sub)
     End Sub
-
-    Private Shared ReadOnly Property Main As TKW_Main
-        Get
-            Return Poomsae_Checkin.My.MyProject.Forms.TKW_Main
-        End Get
-    End Property
 
     ''' <summary>The names of the forms floating in the dock of the main window.</summary>
     Friend Shared Function Hosted() As String()

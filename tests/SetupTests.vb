@@ -29,12 +29,6 @@ Public Class SetupTests
         Next
     End Sub
 
-    Private Shared ReadOnly Property Main As TKW_Main
-        Get
-            Return Poomsae_Checkin.My.MyProject.Forms.TKW_Main
-        End Get
-    End Property
-
     Private Shared Function Saved(entry As String) As String
         Return Inifile.GetValue("Algemeen", entry, "")
     End Function

@@ -133,9 +133,15 @@ Public Module Program
         Pump(100)
         File.Delete(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "PoomsaeCheckin.xml"))
         Poomsae_Checkin.Firststart = True
-        Poomsae_Checkin.My.MyProject.Forms.TKW_Main.Show()
+        Main.Show()
         Pump(300)
     End Sub
+
+    Friend ReadOnly Property Main As Poomsae_Checkin.TKW_Main
+        Get
+            Return Poomsae_Checkin.My.MyProject.Forms.TKW_Main
+        End Get
+    End Property
 
     Public ReadOnly Property Setup As Poomsae_Checkin.TKW_Setup1
         Get
