@@ -242,6 +242,8 @@ Public Class CutoffTests
                    OpenCourt(d, 1)
                    ClickCell(1, 4)
                    Dim p = Panels()(0)
+                   ' the icons lie inside the entry's panel, where a mouse reaches them (fonts.conf)
+                   Assert.All({p.imgOk, p.imgNotOk}, Sub(c) Assert.True(p.ClientRectangle.Contains(p.RectangleToClient(c.Parent.RectangleToScreen(c.Bounds)))))
                    Assert.Empty(Click(p.imgOk, "OnClick", EventArgs.Empty))
                    Assert.Equal({"True", "2", "True"}, {CStr(d.Scalar(T, "select NoParticipation from poomsaeresults where id = 10")), Announcer.lblActief.Text, CStr(p.CompetitorNotOk)})
                    Assert.EndsWith("|1/3|||| Blue,ffffffc0,ffffffc0,ffffffc0,ffffffc0", Row(1))
