@@ -161,13 +161,13 @@ Public Class CutoffTests
     End Sub
 
     ' The competitor count of the caption: participants per entry by form type (pairs and free
-    ' individual 2, team 3, free team 5, else 1), rounded to even.
+    ' pairs 2, team 3, free team 5, else 1), rounded to even.
     <Fact>
     Public Sub CaptionCountsEntriesPerFormType()
         Dim d = MakeData()
         Ui.Run(Sub()
                    SetupOk(d.Folder, 7, 0)
-                   For Each c In {"4 7 7", "5 7 4", "7 5 2", "6 12 4", "9 10 2", "12 3 3"}
+                   For Each c In {"4 7 7", "5 7 4", "8 5 2", "6 12 4", "9 10 2", "12 3 3"}
                        Dim v = c.Split(" "c)
                        d.Exec(T, "update poule_indeling set toernooivorm = ?, aantal_deelnemers = ? where pouledln = 'IND-J'", v(0), v(1))
                        Schedule.btnCourt1.PerformClick()
@@ -210,10 +210,11 @@ Public Class CutoffTests
 
     ' J8: the entries of the category and round in start order with number, names, clubs, country,
     ' flag, scores and ranking, the counts, and the photo written out; teams joined by "/" with
-    ' their clubs once and their split badge.
+    ' their clubs once and their split badge, and one not yet scored (no total) without scores.
     <Fact>
     Public Sub AnnouncerListsTheEntriesInStartOrder()
         Dim d = MakeData()
+        d.Exec(T, "update poomsaeresults set totaaloverall = null where id = 13")
         Dim tmp = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "tmp")
         If Directory.Exists(tmp) Then Directory.Delete(tmp, True)
         Ui.Run(Sub()

@@ -81,6 +81,7 @@ Public Class FightTests
                    Assert.Equal("Late start", p(4).Info)
                    Assert.Equal(SystemColors.Control, p(0).BackColor)
                    Assert.Equal(ColorTranslator.FromOle(&H80FF00), p(3).BackColor)
+                   Assert.All(p(0).cmdWinner.Items.Cast(Of Telerik.WinControls.UI.RadMenuButtonItem), Sub(i) Assert.True(i.ShouldPaint, i.Text))
                    form.Close()
                End Sub)
     End Sub
@@ -132,10 +133,12 @@ Public Class FightTests
     End Sub
 
     ' Each side: scores and averages only once scored, presentation and technique in the order of
-    ' the form type (4-6, 7-9, else left as they were), ranking 1 highlighted, and the form status.
+    ' the form type (4-6, 7-9, else left as they were), ranking 1 highlighted, and the form status;
+    ' a side without its result row (18) is left as it was.
     <Fact>
     Public Sub ScoresWinnerAndFormStatusPerSide()
         Dim d = MakeData()
+        d.Exec("toernooi1.mdb", "delete from PoomsaeResults_elimination where id = 18")
         Ui.Run(Sub()
                    OpenByOk(d)
                    Dim p = Panels()

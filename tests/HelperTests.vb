@@ -97,8 +97,8 @@ Public Class HelperTests
                End Sub)
     End Sub
 
-    ' J13: FormResizer scales the named controls it recorded, and their fonts, to the new size;
-    ' nothing before it has recorded, nor unnamed or nested controls it never recorded.
+    ' J13: FormResizer scales the named controls it recorded, those inside a panel too, and their
+    ' fonts, to the new size; nothing before it has recorded, nor unnamed controls.
     <Fact>
     Public Sub FormResizerScalesRecordedControlsAndFonts()
         Using f As New Form With {.Size = New Size(800, 600)}
@@ -113,7 +113,7 @@ Public Class HelperTests
             Assert.Equal(New Rectangle(100, 20, 80, 30), b.Bounds)
             rs.FindAllControls(f)
             rs.ResizeAllControls(f, 1200, 600)
-            Assert.Equal({New Rectangle(150, 20, 120, 30), New Rectangle(0, 100, 600, 100), New Rectangle(10, 10, 50, 20), New Rectangle(10, 300, 50, 20)},
+            Assert.Equal({New Rectangle(150, 20, 120, 30), New Rectangle(0, 100, 600, 100), New Rectangle(15, 10, 75, 20), New Rectangle(10, 300, 50, 20)},
                          {b.Bounds, p.Bounds, inner.Bounds, unnamed.Bounds})
             Assert.Equal(10, b.Font.Size)
         End Using

@@ -14,11 +14,12 @@ Public Class FormResizer
     Public originalHeight As Integer = -1
     Public originalWidth As Integer = -1
 
-    Public Sub FindAllControls(ByVal thisCtrl As Control)
+    Public Sub FindAllControls(ByVal thisCtrl As Control, Optional ByVal nested As Boolean = False)
         ' The baseline size is kept only from the first call, so later calls never move it.
         If originalHeight = -1 Then originalHeight = thisCtrl.Height
         If originalWidth = -1 Then originalWidth = thisCtrl.Width
-        ctrlDict.Clear()
+        ' The controls inside a container are added to those of the call that reached them.
+        If Not nested Then ctrlDict.Clear()
 
         For Each c As Control In thisCtrl.Controls
             Try
@@ -38,6 +39,7 @@ Public Class FormResizer
             Catch ex As Exception
             End Try
             If c.Controls.Count > 0 Then
+                FindAllControls(c, True)
             End If
         Next
 

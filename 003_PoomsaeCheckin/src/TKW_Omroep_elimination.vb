@@ -77,13 +77,15 @@ Friend Class TKW_Omroep_elimination
                 rs1 = db_toernooi.OpenRecordset(Query, DAO.RecordsetTypeEnum.dbOpenDynaset, DAO.RecordsetOptionEnum.dbReadOnly)
                 tel = 0
 
-                ' With no rows FillPanel is not called, so the panels and the count from the
-                ' previous refresh stay on screen.
+                ' With no rows the panels and the count of the previous refresh are cleared.
                 If rs1.EOF = False Then
 
 
                     ' The loop below writes FrameFight.Item(tel) for every row, so the panels
-                    ' built here must cover every row returned.
+                    ' built here must cover every row returned: a dynaset counts them all only
+                    ' after MoveLast.
+                    rs1.MoveLast()
+                    rs1.MoveFirst()
                     FillPanel(rs1.RecordCount)
                     lblAantal.Text = Trim(Str(rs1.RecordCount))
 
@@ -244,7 +246,7 @@ Friend Class TKW_Omroep_elimination
 
                             ' Competitor 2's results are read only inside this branch. When ID1
                             ' has no row, neither side's scores, colours or form texts are
-                            ' updated.
+                            ' updated; when ID2 has none, competitor 2's are not.
                             Query = "Select * from PoomsaeResults_elimination where id=" & FrameFight.Item(tel).ID1
                             rs2 = db_toernooi.OpenRecordset(Query, DAO.RecordsetTypeEnum.dbOpenDynaset)
 
@@ -315,53 +317,55 @@ Friend Class TKW_Omroep_elimination
                                 Query = "Select * from PoomsaeResults_elimination where id=" & FrameFight.Item(tel).ID2
                                 rs2 = db_toernooi.OpenRecordset(Query, DAO.RecordsetTypeEnum.dbOpenDynaset)
 
-                                If IsDBNull(rs2.Fields("totaaloverall").Value) = False Then
-                                    If rs2.Fields("totaaloverall").Value > 0 Then
-                                        FrameFight.Item(tel).Score2Visible = True
-                                        FrameFight.Item(tel).Score2 = FixNumericOutput(rs2.Fields("totaaloverall").Value, decimalen)
-                                        FrameFight.Item(tel).Average2Visible = True
-                                        FrameFight.Item(tel).Average2 = FixNumericOutput(rs2.Fields("totaalaverage").Value, decimalen)
+                                If rs2.EOF = False Then
+                                    If IsDBNull(rs2.Fields("totaaloverall").Value) = False Then
+                                        If rs2.Fields("totaaloverall").Value > 0 Then
+                                            FrameFight.Item(tel).Score2Visible = True
+                                            FrameFight.Item(tel).Score2 = FixNumericOutput(rs2.Fields("totaaloverall").Value, decimalen)
+                                            FrameFight.Item(tel).Average2Visible = True
+                                            FrameFight.Item(tel).Average2 = FixNumericOutput(rs2.Fields("totaalaverage").Value, decimalen)
 
-                                        FrameFight.Item(tel).Pres2Visible = True
-                                        If .Fields("toernooivorm").Value >= 4 And .Fields("toernooivorm").Value <= 6 Then
-                                            FrameFight.Item(tel).Pres2 = FixNumericOutput(rs2.Fields("totaalpresentatieaverage").Value, decimalen)
-                                            FrameFight.Item(tel).Acc2 = FixNumericOutput(rs2.Fields("totaaltechniekaverage").Value, decimalen)
-                                        ElseIf .Fields("toernooivorm").Value >= 7 And .Fields("toernooivorm").Value <= 9 Then
-                                            FrameFight.Item(tel).Pres2 = FixNumericOutput(rs2.Fields("totaaltechniekaverage").Value, decimalen)
-                                            FrameFight.Item(tel).Acc2 = FixNumericOutput(rs2.Fields("totaalpresentatieaverage").Value, decimalen)
+                                            FrameFight.Item(tel).Pres2Visible = True
+                                            If .Fields("toernooivorm").Value >= 4 And .Fields("toernooivorm").Value <= 6 Then
+                                                FrameFight.Item(tel).Pres2 = FixNumericOutput(rs2.Fields("totaalpresentatieaverage").Value, decimalen)
+                                                FrameFight.Item(tel).Acc2 = FixNumericOutput(rs2.Fields("totaaltechniekaverage").Value, decimalen)
+                                            ElseIf .Fields("toernooivorm").Value >= 7 And .Fields("toernooivorm").Value <= 9 Then
+                                                FrameFight.Item(tel).Pres2 = FixNumericOutput(rs2.Fields("totaaltechniekaverage").Value, decimalen)
+                                                FrameFight.Item(tel).Acc2 = FixNumericOutput(rs2.Fields("totaalpresentatieaverage").Value, decimalen)
+                                            End If
+
+                                        Else
+                                            FrameFight.Item(tel).Score2Visible = False
+                                            FrameFight.Item(tel).Average2Visible = False
+                                            FrameFight.Item(tel).Pres2Visible = False
+                                            FrameFight.Item(tel).Acc2Visible = False
+
                                         End If
-
                                     Else
                                         FrameFight.Item(tel).Score2Visible = False
                                         FrameFight.Item(tel).Average2Visible = False
                                         FrameFight.Item(tel).Pres2Visible = False
                                         FrameFight.Item(tel).Acc2Visible = False
-
                                     End If
-                                Else
-                                    FrameFight.Item(tel).Score2Visible = False
-                                    FrameFight.Item(tel).Average2Visible = False
-                                    FrameFight.Item(tel).Pres2Visible = False
-                                    FrameFight.Item(tel).Acc2Visible = False
-                                End If
 
-                                If rs2.Fields("ranking").Value = 1 Then
-                                    FrameFight.Item(tel).hongBackcolor = System.Drawing.Color.Lime
-                                ElseIf rs2.Fields("ranking").Value = 2 Then
-                                    FrameFight.Item(tel).hongBackcolor = System.Drawing.Color.Transparent
-                                Else
-                                    FrameFight.Item(tel).hongBackcolor = System.Drawing.Color.Transparent
-                                End If
+                                    If rs2.Fields("ranking").Value = 1 Then
+                                        FrameFight.Item(tel).hongBackcolor = System.Drawing.Color.Lime
+                                    ElseIf rs2.Fields("ranking").Value = 2 Then
+                                        FrameFight.Item(tel).hongBackcolor = System.Drawing.Color.Transparent
+                                    Else
+                                        FrameFight.Item(tel).hongBackcolor = System.Drawing.Color.Transparent
+                                    End If
 
-                                FrameFight.Item(tel).WinnerVisible = True
+                                    FrameFight.Item(tel).WinnerVisible = True
 
-                                If rs2.Fields("totaalronde_tech").Value = 0 And rs2.Fields("totaalronde_pres").Value = 0 Then
-                                    FrameFight.Item(tel).ShowForm2Text = "SHOW FORM (1)"
-                                ElseIf rs2.Fields("numberforms").Value = 2 And (rs2.Fields("totaalronde_tech_vorm2").Value = 0 And rs2.Fields("totaalronde_pres_vorm2").Value = 0) Then
-                                    FrameFight.Item(tel).ShowForm2Text = "SHOW FORM (2)"
-                                Else
-                                    FrameFight.Item(tel).ShowForm2Text = "Forms completed"
-                                    FrameFight.Item(tel).ShowForm2Backcolor = Color.Lime
+                                    If rs2.Fields("totaalronde_tech").Value = 0 And rs2.Fields("totaalronde_pres").Value = 0 Then
+                                        FrameFight.Item(tel).ShowForm2Text = "SHOW FORM (1)"
+                                    ElseIf rs2.Fields("numberforms").Value = 2 And (rs2.Fields("totaalronde_tech_vorm2").Value = 0 And rs2.Fields("totaalronde_pres_vorm2").Value = 0) Then
+                                        FrameFight.Item(tel).ShowForm2Text = "SHOW FORM (2)"
+                                    Else
+                                        FrameFight.Item(tel).ShowForm2Text = "Forms completed"
+                                        FrameFight.Item(tel).ShowForm2Backcolor = Color.Lime
+                                    End If
                                 End If
 
                             End If
@@ -374,6 +378,9 @@ Friend Class TKW_Omroep_elimination
 
                     End With
 
+                Else
+                    FillPanel(0)
+                    lblAantal.Text = "0"
                 End If
 
                 rs1.Close()
@@ -383,6 +390,7 @@ Friend Class TKW_Omroep_elimination
             End If
 
         Catch ex As Exception
+            CloseTournamentDatabase()
             MsgBox(ex.GetBaseException.ToString)
         End Try
         GC.Collect()

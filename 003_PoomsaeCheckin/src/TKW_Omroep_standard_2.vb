@@ -77,7 +77,8 @@ Public Class TKW_Omroep_standard_2
                 yourRecordset = db_toernooi.OpenRecordset(yourparti, DAO.RecordsetTypeEnum.dbOpenDynaset)
 
                 ' Participants counts all rows of the category, round and subround, including
-                ' entries marked absent.
+                ' entries marked absent; a dynaset counts them all only after MoveLast.
+                If Not yourRecordset.EOF Then yourRecordset.MoveLast()
                 lblAantal.Text = Trim(CStr(yourRecordset.RecordCount))
 
                 ' Active counts only rows with NoParticipation false, for the same filter as below
@@ -121,6 +122,7 @@ Public Class TKW_Omroep_standard_2
                     Exit Sub
                 End If
 
+                If Not yourRecordset.EOF Then yourRecordset.MoveLast()
                 FillPanel(yourRecordset.RecordCount)
                 Androidindexcount = yourRecordset.RecordCount
 
@@ -218,7 +220,7 @@ Public Class TKW_Omroep_standard_2
                             If Not yourRecordset3.NoMatch Then
 
                                 If Not IsDBNull(yourRecordset.Fields("afkorting").Value) Then
-                                    If (yourLandenRecordset.Fields("afkorting").Value & "") <> "" Then
+                                    If (yourRecordset.Fields("afkorting").Value & "") <> "" Then
                                         CompetitorDetail(looprecord).Vlag = FlagsFromResource.Flag(yourRecordset.Fields("afkorting").Value)
                                     Else
                                         CompetitorDetail(looprecord).Vlag = Nothing
@@ -269,7 +271,7 @@ Public Class TKW_Omroep_standard_2
                             ' the query returns no rows.
                             lblCategorie.Text = maincategory
 
-                            If Not IsDBNull(yourRecordset.Fields("totaaloverall").Value) And yourRecordset.Fields("totaaloverall").Value > 0 Then
+                            If Not IsDBNull(yourRecordset.Fields("totaaloverall").Value) AndAlso yourRecordset.Fields("totaaloverall").Value > 0 Then
                                 CompetitorDetail(looprecord).OverallscoreVisible = True
                                 CompetitorDetail(looprecord).Overallscore = FixNumericOutput(.Fields("totaaloverall").Value, 1)
 
@@ -517,6 +519,7 @@ LeesFout:
 
 
         Catch ex As Exception
+            CloseTournamentDatabase()
             MsgBox("Error while updating the 'no participation'. Please try again", MsgBoxStyle.Critical)
 
         End Try
@@ -560,6 +563,7 @@ LeesFout:
 
 
         Catch ex As Exception
+            CloseTournamentDatabase()
             MsgBox("Error while updating the 'no participation'. Please try again", MsgBoxStyle.Critical)
 
         End Try

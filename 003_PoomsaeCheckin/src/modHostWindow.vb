@@ -36,10 +36,11 @@ Module modHostWindow
                 ' Walk backwards so that closing a window that drops out of DockWindows does not
                 ' shift the indices still to visit.
                 For Myindex = TKW_Main.RadDock1.DockWindows.Count - 1 To 0 Step -1
-                    ' Frm is only checked for a name: every floating dock window with no active
-                    ' control is closed, not just the one hosting Frm. A dock window that is not a
-                    ' ContainerControl throws here and the function returns False.
-                    If CType(TKW_Main.RadDock1.DockWindows(Myindex), ContainerControl).ActiveControl Is Nothing And TKW_Main.RadDock1.DockWindows(Myindex).DockState = DockState.Floating Then
+                    ' The floating dock window hosting Frm is closed, and one that hosts nothing
+                    ' any more (a form's Disposed handler comes here once the form has left its
+                    ' window). A dock window that is not a ContainerControl throws here and the
+                    ' function returns False.
+                    If (CType(TKW_Main.RadDock1.DockWindows(Myindex), ContainerControl).Controls.Count = 0 OrElse TKW_Main.RadDock1.DockWindows(Myindex).Controls.Contains(Frm)) And TKW_Main.RadDock1.DockWindows(Myindex).DockState = DockState.Floating Then
                         TKW_Main.RadDock1.DockWindows(Myindex).Close()
                     End If
                 Next

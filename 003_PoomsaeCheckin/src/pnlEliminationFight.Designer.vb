@@ -317,7 +317,7 @@ Partial Class pnlEliminationFight
         Me.miHONGWithdrawal.Bounds = New System.Drawing.Rectangle(0, 0, 250, 30)
         Me.miHONGWithdrawal.Font = New System.Drawing.Font("Segoe UI", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.miHONGWithdrawal.Name = "miHONGWithdrawal"
-        Me.miHONGWithdrawal.ShouldPaint = False
+        Me.miHONGWithdrawal.ShouldPaint = True
         Me.miHONGWithdrawal.Text = "HONG by withdrawal"
         Me.miHONGWithdrawal.UseCompatibleTextRendering = False
         '

@@ -285,8 +285,8 @@ Error_Handler:
                                 ' Converts the participant count into the number of entries. The
                                 ' Integer assignment rounds to the nearest even number, so 7 pair
                                 ' participants become 3.5 and then 4.
-                                If toernooivorm = 5 Or toernooivorm = 7 Then
-                                    '5=pair normal, 7=free individual
+                                If toernooivorm = 5 Or toernooivorm = 8 Then
+                                    '5=pair normal, 8=free pair
                                     veld = ds_tempx.Fields("aantal_deelnemers").Value / 2
                                 ElseIf toernooivorm = 6 Then
                                     '6=team normal 
@@ -358,6 +358,7 @@ Error_Handler:
                 ds_temp.Close()
                 CloseTournamentDatabase()
             Catch ex As Exception
+                CloseTournamentDatabase()
                 MsgBox(modException.GetExceptionInfo(ex))
             End Try
         End If
@@ -559,9 +560,9 @@ Error_Handler:
         tp2row = e.RowIndex + 1
 
         If IsNothing(TP2.Rows(e.RowIndex).Cells(e.ColumnIndex).Value) = False Then
-            ' And binds before Or, so clicks on plain text cells and every click in the order
-            ' column are rejected.
-            If Not IsNumeric(TP2.Rows(e.RowIndex).Cells(e.ColumnIndex).Value) And InStr(TP2.Rows(e.RowIndex).Cells(e.ColumnIndex).Value.ToString, "/") = 0 Or tp2col = 1 Then
+            ' And binds before Or, so clicks on plain text cells and every click left of the
+            ' round columns are rejected.
+            If Not IsNumeric(TP2.Rows(e.RowIndex).Cells(e.ColumnIndex).Value) And InStr(TP2.Rows(e.RowIndex).Cells(e.ColumnIndex).Value.ToString, "/") = 0 Or tp2col < 5 Then
                 MsgBox("Select a round to show the competitor list", MsgBoxStyle.Information, Me.Text)
                 Exit Sub
             End If
@@ -611,6 +612,7 @@ Error_Handler:
                 ' Changing those colours there would let elimination rounds be opened here.
                 If Ronde = 3 And TP2.Rows(e.RowIndex).Cells(e.ColumnIndex).Style.BackColor.Equals(Color.Yellow) And TP2.Rows(e.RowIndex).Cells(e.ColumnIndex).Style.ForeColor.Equals(Color.Black) Then
                     MsgBox("This is an elimination round and can not be completed in this module. Please select fight schedule to get to the fights", MsgBoxStyle.Critical, Me.Text)
+                    CloseTournamentDatabase()
                     Exit Sub
                 End If
                 CloseTournamentDatabase()

@@ -35,7 +35,7 @@ namespace DAO
         public Recordset OpenRecordset(string name, RecordsetTypeEnum type, RecordsetOptionEnum options = 0)
         {
             bool table = type == RecordsetTypeEnum.dbOpenTable || !name.Trim().Contains(" ");
-            return new Recordset(this, table ? "SELECT * FROM [" + name.Trim() + "]" : Jet(name), table ? name.Trim() : null);
+            return new Recordset(this, table ? "SELECT * FROM [" + name.Trim() + "]" : Jet(name), table ? name.Trim() : null, type == RecordsetTypeEnum.dbOpenTable);
         }
 
         public void Execute(string sql, RecordsetOptionEnum options = 0)

@@ -1,6 +1,7 @@
 // Stand-in for DAO (the Jet engine) over SQLite: Recordset, Fields and Field. A recordset holds
 // all rows of its result, read once when it opens; Field.Value gives DBNull for NULL, a Date for
-// a DATETIME column, a Boolean for a BIT (yes/no) column and a Byte() for a BLOB (picture).
+// a DATETIME column, a Boolean for a BIT (yes/no) column and a Byte() for a BLOB (picture). As in
+// Jet, only a table-type recordset counts all its rows at once; any other counts the rows reached.
 using System;
 using System.Collections.Generic;
 
@@ -10,14 +11,16 @@ namespace DAO
     {
         readonly Database db;
         readonly string table;
+        readonly bool tableType;
         List<string> names = new List<string>();
         List<object[]> rows = new List<object[]>();
-        int pos;
+        int pos, reached;
 
-        internal Recordset(Database db, string sql, string table)
+        internal Recordset(Database db, string sql, string table, bool tableType)
         {
             this.db = db;
             this.table = table;
+            this.tableType = tableType;
             Load(sql, null);
         }
 
@@ -26,6 +29,7 @@ namespace DAO
             names = new List<string>();
             rows = new List<object[]>();
             pos = 0;
+            reached = 1;
             using (var cmd = db.Command(sql))
             {
                 cmd.Parameters.AddWithValue("@key", key ?? DBNull.Value);
@@ -48,11 +52,19 @@ namespace DAO
 
         public bool EOF { get { return pos >= rows.Count; } }
 
-        public int RecordCount { get { return rows.Count; } }
+        /// <summary>All rows of a table-type recordset; else the rows reached so far (all after MoveLast).</summary>
+        public int RecordCount { get { return tableType ? rows.Count : Math.Min(reached, rows.Count); } }
 
         public void MoveFirst() { pos = 0; }
 
-        public void MoveNext() { pos++; }
+        public void MoveNext() { pos++; reached = Math.Max(reached, pos + 1); }
+
+        public void MoveLast()
+        {
+            if (rows.Count == 0) throw new InvalidOperationException("No current record.");
+            pos = rows.Count - 1;
+            reached = rows.Count;
+        }
 
         public void Close() { rows.Clear(); }
 
