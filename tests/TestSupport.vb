@@ -76,7 +76,7 @@ End Module
 ''' A data directory made from the schema files that ship with the program, and rows put into it.
 ''' </summary>
 Public Class DataDir
-    Public Shared ReadOnly SchemaDir As String = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "../../../../003_PoomsaeCheckin/src/schema"))
+    Public Shared ReadOnly SchemaDir As String = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "../../../../PoomsaeCheckin/schema"))
     Public ReadOnly Folder As String = Path.Combine(Path.GetTempPath(), "poomsae-" & Guid.NewGuid().ToString("N"))
 
     Public Sub New()
