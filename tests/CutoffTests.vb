@@ -91,7 +91,7 @@ Public Class CutoffTests
 
     Const Empty5 = "ffffffc0,ffffffc0,ffffffc0,ffffffc0,ffffffc0"
 
-    ' J6: Settings Ok floats the schedule with a button per court; a court fills the grid with its
+    ' Settings Ok floats the schedule with a button per court; a court fills the grid with its
     ' categories of the play date and group; the 30-second refresh fills it again.
     <Fact>
     Public Sub CourtButtonFillsTheGridAndTheTimerRefreshesIt()
@@ -176,7 +176,7 @@ Public Class CutoffTests
                End Sub)
     End Sub
 
-    ' J7: a round cell opens the announcer list for that category and round; with the list open,
+    ' A round cell opens the announcer list for that category and round; with the list open,
     ' another round cell tells it to reload.
     <Fact>
     Public Sub RoundCellOpensTheListOrMakesItReload()
@@ -208,7 +208,7 @@ Public Class CutoffTests
                End Sub)
     End Sub
 
-    ' J8: the entries of the category and round in start order with number, names, clubs, country,
+    ' The entries of the category and round in start order with number, names, clubs, country,
     ' flag, scores and ranking, the counts, and the photo written out; teams joined by "/" with
     ' their clubs once and their split badge, and one not yet scored (no total) without scores.
     <Fact>
@@ -234,7 +234,7 @@ Public Class CutoffTests
                End Sub)
     End Sub
 
-    ' J9: the present icon marks an entry absent, the absent icon present again; each updates the
+    ' The present icon marks an entry absent, the absent icon present again; each updates the
     ' database, the active count and the schedule's colours.
     <Fact>
     Public Sub PresenceIconsMarkAbsentAndPresent()

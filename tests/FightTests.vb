@@ -61,7 +61,7 @@ Public Class FightTests
         Assert.Empty(AnswerMessageBoxes(DialogResult.OK, Sub() SetupOk(d.Folder, 1, 0)))
     End Sub
 
-    ' J10: Settings Ok on an elimination tournament opens the fight schedule of the court with the
+    ' Settings Ok on an elimination tournament opens the fight schedule of the court with the
     ' undecided fights of the play date and category group, in their order.
     <Fact>
     Public Sub SettingsOkOnAnEliminationTournamentListsTheUndecidedFights()

@@ -1,6 +1,6 @@
 Public Class FlagsTests
 
-    ' J14: a country code with a flag in the library gives its bitmap; an unknown code gives Nothing.
+    ' A country code with a flag in the library gives its bitmap; an unknown code gives Nothing.
     <Fact>
     Public Sub FlagGivesTheBitmapOfAKnownCodeAndNothingOtherwise()
         Dim flags As New TP4Resources.Flags

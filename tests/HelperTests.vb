@@ -14,7 +14,7 @@ Public Class HelperTests
         Return {"Left", "Top", "Width", "Height"}.Select(Function(k) CStr(Inifile.GetValue(name, k, ""))).ToArray()
     End Function
 
-    ' J12: a hosted window floats at its saved place and size and opens no second copy; closing
+    ' A hosted window floats at its saved place and size and opens no second copy; closing
     ' it (by its window or by the form itself) saves its place and size and closes its dock
     ' window only, and it reopens at the saved place.
     <Fact>
@@ -50,7 +50,7 @@ Public Class HelperTests
                End Sub)
     End Sub
 
-    ' J12: without a scoreboard a special window floats in the dock and CloseSpecialWindow closes
+    ' Without a scoreboard a special window floats in the dock and CloseSpecialWindow closes
     ' its dock window; with one it shows transparent on the second (here the only) screen, and is
     ' closed with its place saved. No second copy either way.
     <Fact>
@@ -81,7 +81,7 @@ Public Class HelperTests
                End Sub)
     End Sub
 
-    ' J12: ResizeFloatWindow stretches the hosted form to its window; any other sender throws.
+    ' ResizeFloatWindow stretches the hosted form to its window; any other sender throws.
     <Fact>
     Public Sub ResizeFloatWindowStretchesTheHostedForm()
         Ui.Run(Sub()
@@ -97,7 +97,7 @@ Public Class HelperTests
                End Sub)
     End Sub
 
-    ' J13: FormResizer scales the named controls it recorded, those inside a panel too, and their
+    ' FormResizer scales the named controls it recorded, those inside a panel too, and their
     ' fonts, to the new size; nothing before it has recorded, nor unnamed controls.
     <Fact>
     Public Sub FormResizerScalesRecordedControlsAndFonts()
@@ -119,7 +119,7 @@ Public Class HelperTests
         End Using
     End Sub
 
-    ' J13: ReadImageInfo reads type, size and depth of PNG (by colour type), GIF, BMP and JPEG
+    ' ReadImageInfo reads type, size and depth of PNG (by colour type), GIF, BMP and JPEG
     ' files, and 0 x 0 for what it can't read.
     <Fact>
     Public Sub ReadImageInfoReadsEachImageType()
@@ -146,7 +146,7 @@ Public Class HelperTests
         Directory.Delete(folder, True)
     End Sub
 
-    ' J13: GetExceptionInfo gives the type, the HRESULT in hex, the message, the stack and a line
+    ' GetExceptionInfo gives the type, the HRESULT in hex, the message, the stack and a line
     ' per stack frame with a file.
     <Fact>
     Public Sub GetExceptionInfoFormatsAnException()

@@ -3,7 +3,7 @@ Imports Telerik.WinControls.UI.Docking
 
 Public Class MainTests
 
-    ' J2: the main window reads its settings file, shows the version, fills the forms list and
+    ' The main window reads its settings file, shows the version, fills the forms list and
     ' floats Setup in the dock.
     <Fact>
     Public Sub MainWindowOpensWithVersionFormsListAndSetupFloating()
@@ -24,7 +24,7 @@ Public Class MainTests
         Return Main.RadDock1.DockWindows.SelectMany(Function(w) w.Controls.OfType(Of Form)()).Select(Function(f) f.Name).ToArray()
     End Function
 
-    ' J2 menu: each item opens its window the way the code decides, never a second copy; End
+    ' Each menu item opens its window the way the code decides, never a second copy; End
     ' Program asks and only Yes ends it.
     <Fact>
     Public Sub MenuOpensItsWindowsAndEndProgramAsksFirst()
@@ -61,7 +61,7 @@ Public Class MainTests
                End Sub)
     End Sub
 
-    ' J11: the licence screen shows the licence as the stand-in answers it (no licence loads),
+    ' The licence screen shows the licence as the stand-in answers it (no licence loads),
     ' Copy puts the hardware code on the clipboard and Remove acts on no licence; in evaluation
     ' it says so and hides Remove.
     <Fact>

@@ -46,7 +46,7 @@ Public Class SetupTests
         Return Main.RadDock1.DockWindows.Any(Function(w) w.DockState = Docking.DockState.Floating AndAlso w.Controls(0) Is frm)
     End Function
 
-    ' J3: Apply saves the folder and fills the list with the poomsae tournaments, labelled
+    ' Apply saves the folder and fills the list with the poomsae tournaments, labelled
     ' "NN name (date)"; Setup opened again applies the saved folder and selects the saved tournament.
     <Fact>
     Public Sub ApplyFillsTournamentListAndReselectsSavedTournament()
@@ -89,7 +89,7 @@ Public Class SetupTests
                End Sub)
     End Sub
 
-    ' J4: choosing a tournament saves it and shows its play date, type, courts and category groups.
+    ' Choosing a tournament saves it and shows its play date, type, courts and category groups.
     <Fact>
     Public Sub ChoosingTournamentShowsDateTypeCourtsAndGroups()
         Dim d = Data()
@@ -129,7 +129,7 @@ Public Class SetupTests
                End Sub)
     End Sub
 
-    ' J5: Settings Ok saves the choice, closes Setup and floats the schedule of the type (a message
+    ' Settings Ok saves the choice, closes Setup and floats the schedule of the type (a message
     ' of the schedule itself is answered: its content is tested with it).
     <Fact>
     Public Sub SettingsOkSavesAndOpensScheduleOfTheType()

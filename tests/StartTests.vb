@@ -1,5 +1,5 @@
 ''' <summary>
-''' J1: the program started as its users start it stops at the licence check, which refuses, puts
+''' The program started as its users start it stops at the licence check, which refuses, puts
 ''' the hardware code on the clipboard and ends the program once its message is answered.
 ''' </summary>
 Public Class StartTests

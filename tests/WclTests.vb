@@ -2,7 +2,7 @@ Imports System.Runtime.InteropServices.ComTypes
 Imports wcl
 
 ''' <summary>
-''' J15: the event providers of the wcl interop (001_wcl). There is no COM here, so the object's
+''' The event providers of the wcl interop. There is no COM here, so the object's
 ''' connection point is a small stand-in that keeps the advised sinks and fires events at them.
 ''' </summary>
 Public Class WclTests
