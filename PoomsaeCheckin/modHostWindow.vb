@@ -15,12 +15,10 @@ Module modHostWindow
         End If
 
         ' We will now create an instance of the HostWindow wrapper that can host a form
-        Dim myform As Form = New Form()
-        myform = frm
-        Dim hostwindow As New HostWindow(myform)
-        hostwindow.DefaultFloatingSize = lees_size(myform)
+        Dim hostwindow As New HostWindow(frm)
+        hostwindow.DefaultFloatingSize = lees_size(frm)
         ' Float the newly created host window
-        TKW_Main.RadDock1.FloatWindow(hostwindow, New Rectangle(lees_positie(myform), lees_size(myform)))
+        TKW_Main.RadDock1.FloatWindow(hostwindow, New Rectangle(lees_positie(frm), lees_size(frm)))
         hostwindow.Visible = True
         Return True
 
@@ -38,9 +36,8 @@ Module modHostWindow
                 For Myindex = TKW_Main.RadDock1.DockWindows.Count - 1 To 0 Step -1
                     ' The floating dock window hosting Frm is closed, and one that hosts nothing
                     ' any more (a form's Disposed handler comes here once the form has left its
-                    ' window). A dock window that is not a ContainerControl throws here and the
-                    ' function returns False.
-                    If (CType(TKW_Main.RadDock1.DockWindows(Myindex), ContainerControl).Controls.Count = 0 OrElse TKW_Main.RadDock1.DockWindows(Myindex).Controls.Contains(Frm)) And TKW_Main.RadDock1.DockWindows(Myindex).DockState = DockState.Floating Then
+                    ' window).
+                    If (TKW_Main.RadDock1.DockWindows(Myindex).Controls.Count = 0 OrElse TKW_Main.RadDock1.DockWindows(Myindex).Controls.Contains(Frm)) And TKW_Main.RadDock1.DockWindows(Myindex).DockState = DockState.Floating Then
                         TKW_Main.RadDock1.DockWindows(Myindex).Close()
                     End If
                 Next
@@ -66,13 +63,11 @@ Module modHostWindow
                 If scoreboard_attached = False Then
 
                     ' We will now create an instance of the HostWindow wrapper that can host a form
-                    Dim myform As Form = New Form()
-                    myform = frm
-                    Dim hostwindow As New HostWindow(myform)
-                    hostwindow.DefaultFloatingSize = lees_size(myform)
+                    Dim hostwindow As New HostWindow(frm)
+                    hostwindow.DefaultFloatingSize = lees_size(frm)
 
                     ' Float the newly created host window
-                    TKW_Main.RadDock1.FloatWindow(hostwindow, New Rectangle(lees_positie(myform), lees_size(myform)))
+                    TKW_Main.RadDock1.FloatWindow(hostwindow, New Rectangle(lees_positie(frm), lees_size(frm)))
                     hostwindow.Visible = True
 
                 Else
@@ -84,14 +79,12 @@ Module modHostWindow
 
                     End If
 
-                    Dim myform As Form = New Form()
-                    myform = frm
                     ' The form is shown fully transparent at the top-left corner of the chosen
                     ' screen.
-                    myform.Opacity = 0
-                    myform.StartPosition = FormStartPosition.Manual
-                    myform.Location = scherm.Bounds.Location
-                    myform.Show()
+                    frm.Opacity = 0
+                    frm.StartPosition = FormStartPosition.Manual
+                    frm.Location = scherm.Bounds.Location
+                    frm.Show()
                 End If
             Catch ex As System.Exception
                 MsgBox(ex.GetBaseException.ToString)
@@ -128,7 +121,7 @@ Module modHostWindow
                     For Myindex = TKW_Main.RadDock1.DockWindows.Count - 1 To 0 Step -1
                         ' A dock window with no child control throws here, and the function
                         ' returns False.
-                        If CType(TKW_Main.RadDock1.DockWindows(Myindex), Control).Controls(0).Name = Frm.Name And TKW_Main.RadDock1.DockWindows(Myindex).DockState = DockState.Floating Then
+                        If TKW_Main.RadDock1.DockWindows(Myindex).Controls(0).Name = Frm.Name And TKW_Main.RadDock1.DockWindows(Myindex).DockState = DockState.Floating Then
                             TKW_Main.RadDock1.DockWindows(Myindex).Close()
                             Exit For
                         End If
