@@ -174,9 +174,7 @@ Friend Class TKW_Omroep_elimination
                                 ' load the cached file. Image.FromFile keeps the file open while
                                 ' the image is in use.
                                 If System.IO.File.Exists(My.Application.Info.DirectoryPath & "\tmp\" & rsFoto.Fields("fotonaam").Value) = False Then
-                                    Dim f As DAO.Field
-                                    f = rsFoto.Fields("fotodata")
-                                    afbeelding = CreateFileFromPicture(f, My.Application.Info.DirectoryPath & "\tmp\" & rsFoto.Fields("fotonaam").Value)
+                                    afbeelding = CreateFileFromPicture(rsFoto.Fields("fotodata"), My.Application.Info.DirectoryPath & "\tmp\" & rsFoto.Fields("fotonaam").Value)
 
                                     If afbeelding = True Then
                                         FrameFight.Item(tel).Foto1 = Nothing
@@ -195,9 +193,7 @@ Friend Class TKW_Omroep_elimination
                             rsFoto.Seek("=", .Fields("speler2").Value)
                             If rsFoto.NoMatch = False Then
                                 If System.IO.File.Exists(My.Application.Info.DirectoryPath & "\tmp\" & rsFoto.Fields("fotonaam").Value) = False Then
-                                    Dim f As DAO.Field
-                                    f = rsFoto.Fields("fotodata")
-                                    afbeelding = CreateFileFromPicture(f, My.Application.Info.DirectoryPath & "\tmp\" & rsFoto.Fields("fotonaam").Value)
+                                    afbeelding = CreateFileFromPicture(rsFoto.Fields("fotodata"), My.Application.Info.DirectoryPath & "\tmp\" & rsFoto.Fields("fotonaam").Value)
 
                                     If afbeelding = True Then
                                         FrameFight.Item(tel).Foto2 = Nothing
@@ -495,16 +491,16 @@ L0:
 
         FrameFight.Clear()
         For i = 1 To aantal
-            Dim ox As New pnlEliminationFight
-            With ox
+            Dim pnl As New pnlEliminationFight
+            With pnl
                 .Size = New System.Drawing.Size(1035, 237)
                 ' Each panel is 237 pixels high, stacked without gaps below a 10 pixel margin. For
                 ' example, i = 1 gives y = 10 and i = 2 gives y = 247.
                 .Location = New System.Drawing.Point(10, (i * 237) - 227)
                 .Name = "Competitordetail" & Trim(i)
             End With
-            RadScrollablePanel1.PanelContainer.Controls.Add(ox)
-            FrameFight.Add(ox)
+            RadScrollablePanel1.PanelContainer.Controls.Add(pnl)
+            FrameFight.Add(pnl)
         Next
 
         RadScrollablePanel1.ResumeLayout()
@@ -517,9 +513,9 @@ L0:
 
         ' This assumes the form sits in a docking HostWindow; any other parent fails here. The
         ' caption is copied to the host window.
-        Dim x As Telerik.WinControls.UI.Docking.HostWindow = Me.Parent
+        Dim hw As Telerik.WinControls.UI.Docking.HostWindow = Me.Parent
 
-        x.Text = Me.Text
+        hw.Text = Me.Text
 
         FormLoad = False
         Me.BringToFront()
