@@ -30,11 +30,11 @@ Public Class TKW_Omroep_standard_2
         ' en plaatst deze in database toernooi
 
 
-        Dim yourRecordset, yourRecordset3, yourFotoRecordset, yourPoomsaeResultsRecordset, yourLandenRecordset, yourToernooiIndexRecordset As DAO.Recordset
-        Dim yourparti As String
+        Dim yourRecordset, yourDeelnemersRecordset, yourFotoRecordset, yourPoomsaeResultsRecordset, yourLandenRecordset, yourToernooiIndexRecordset As DAO.Recordset
+        Dim sql As String
         Dim ok As Boolean = False
         Dim TempFile As String = ""
-        Dim eersteletterdeelnemer As String
+        Dim deelnemernummer As String
         Dim deelnemer As String = ""
         Dim vereniging As String = ""
         Dim volgnummer As Integer = 0
@@ -52,8 +52,8 @@ Public Class TKW_Omroep_standard_2
                 yourToernooiIndexRecordset = db_toernooi.OpenRecordset("ToernooiIndex", DAO.RecordsetTypeEnum.dbOpenTable)
                 yourToernooiIndexRecordset.Index = "Volgnummer"
 
-                yourRecordset3 = db_toernooi.OpenRecordset("Toernooideelnemers", DAO.RecordsetTypeEnum.dbOpenTable)
-                yourRecordset3.Index = "Startnummer"
+                yourDeelnemersRecordset = db_toernooi.OpenRecordset("Toernooideelnemers", DAO.RecordsetTypeEnum.dbOpenTable)
+                yourDeelnemersRecordset.Index = "Startnummer"
 
                 yourFotoRecordset = db_toernooi.OpenRecordset("foto_deelnemers", DAO.RecordsetTypeEnum.dbOpenTable)
                 yourFotoRecordset.Index = "Startnummer"
@@ -70,11 +70,11 @@ Public Class TKW_Omroep_standard_2
 
                 If SplitAanduiding = "" Then
                     ' Quotes in text values are doubled to keep them valid inside the SQL literal.
-                    yourparti = "Select * from PoomsaeResults where toernooivorm=" & toernooivorm & " and dln='" & Replace(MaincategoryDLN, "'", "''") & "' and ronde=" & Ronde & " and subronde=" & subronde & " order by id"
+                    sql = "Select * from PoomsaeResults where toernooivorm=" & toernooivorm & " and dln='" & Replace(MaincategoryDLN, "'", "''") & "' and ronde=" & Ronde & " and subronde=" & subronde & " order by id"
                 ElseIf SplitAanduiding <> "" Then
-                    yourparti = "Select * from PoomsaeResults where split='" & Replace(SplitAanduiding, "'", "''") & "' and toernooivorm=" & toernooivorm & " and dln='" & Replace(MaincategoryDLN, "'", "''") & "' and ronde=" & Ronde & " and subronde=" & subronde & " order by id"
+                    sql = "Select * from PoomsaeResults where split='" & Replace(SplitAanduiding, "'", "''") & "' and toernooivorm=" & toernooivorm & " and dln='" & Replace(MaincategoryDLN, "'", "''") & "' and ronde=" & Ronde & " and subronde=" & subronde & " order by id"
                 End If
-                yourRecordset = db_toernooi.OpenRecordset(yourparti, DAO.RecordsetTypeEnum.dbOpenDynaset)
+                yourRecordset = db_toernooi.OpenRecordset(sql, DAO.RecordsetTypeEnum.dbOpenDynaset)
 
                 ' Participants counts all rows of the category, round and subround, including
                 ' entries marked absent; a dynaset counts them all only after MoveLast.
@@ -83,8 +83,8 @@ Public Class TKW_Omroep_standard_2
 
                 ' Active counts only rows with NoParticipation false, for the same filter as below
                 ' but without the split condition.
-                yourparti = "Select count(1) as aantal from PoomsaeResults where toernooivorm=" & toernooivorm & " and dln='" & Replace(MaincategoryDLN, "'", "''") & "' and ronde=" & Ronde & " and subronde=" & subronde & " and NoParticipation=false"
-                yourRecordset = db_toernooi.OpenRecordset(yourparti, DAO.RecordsetTypeEnum.dbOpenDynaset)
+                sql = "Select count(1) as aantal from PoomsaeResults where toernooivorm=" & toernooivorm & " and dln='" & Replace(MaincategoryDLN, "'", "''") & "' and ronde=" & Ronde & " and subronde=" & subronde & " and NoParticipation=false"
+                yourRecordset = db_toernooi.OpenRecordset(sql, DAO.RecordsetTypeEnum.dbOpenDynaset)
 
                 lblActief.Text = yourRecordset("aantal").Value.ToString
 
@@ -93,29 +93,29 @@ Public Class TKW_Omroep_standard_2
                 orderby = "startvolgorde asc"
 
                 If SplitAanduiding = "" Then
-                    yourparti = "Select id,startvolgorde,deelnemer1,deelnemer2,deelnemer3,deelnemer4,deelnemer5,VE.naam,VE2.naam,VE3.naam,VE4.naam,VE5.naam,afkorting,totaaloverall,NoParticipation,ranking,rankingoffset,totaalaverage,totaaltechniekaverage,totaalpresentatieaverage,split,diskwalificatie "
-                    yourparti = yourparti & "from (((((PoomsaeResults PR "
-                    yourparti = yourparti & "left join verenigingen VE on VE.verenigingsnummer=cdbl(PR.vereniging)) "
-                    yourparti = yourparti & "left join verenigingen VE2 on VE2.verenigingsnummer=cdbl(PR.vereniging2)) "
-                    yourparti = yourparti & "left join verenigingen VE3 on VE3.verenigingsnummer=cdbl(PR.vereniging3)) "
-                    yourparti = yourparti & "left join verenigingen VE4 on VE4.verenigingsnummer=cdbl(PR.vereniging4)) "
-                    yourparti = yourparti & "left join verenigingen VE5 on VE5.verenigingsnummer=cdbl(PR.vereniging5)) "
-                    yourparti = yourparti & "left join landen on landen.landcode=VE.landcode "
-                    yourparti = yourparti & "where toernooivorm=" & toernooivorm & " and dln='" & Replace(MaincategoryDLN, "'", "''") & "' and ronde=" & Ronde & " and subronde=" & subronde & " order by " & orderby
+                    sql = "Select id,startvolgorde,deelnemer1,deelnemer2,deelnemer3,deelnemer4,deelnemer5,VE.naam,VE2.naam,VE3.naam,VE4.naam,VE5.naam,afkorting,totaaloverall,NoParticipation,ranking,rankingoffset,totaalaverage,totaaltechniekaverage,totaalpresentatieaverage,split,diskwalificatie "
+                    sql = sql & "from (((((PoomsaeResults PR "
+                    sql = sql & "left join verenigingen VE on VE.verenigingsnummer=cdbl(PR.vereniging)) "
+                    sql = sql & "left join verenigingen VE2 on VE2.verenigingsnummer=cdbl(PR.vereniging2)) "
+                    sql = sql & "left join verenigingen VE3 on VE3.verenigingsnummer=cdbl(PR.vereniging3)) "
+                    sql = sql & "left join verenigingen VE4 on VE4.verenigingsnummer=cdbl(PR.vereniging4)) "
+                    sql = sql & "left join verenigingen VE5 on VE5.verenigingsnummer=cdbl(PR.vereniging5)) "
+                    sql = sql & "left join landen on landen.landcode=VE.landcode "
+                    sql = sql & "where toernooivorm=" & toernooivorm & " and dln='" & Replace(MaincategoryDLN, "'", "''") & "' and ronde=" & Ronde & " and subronde=" & subronde & " order by " & orderby
                 Else
-                    yourparti = "Select id,startvolgorde,deelnemer1,deelnemer2,deelnemer3,deelnemer4,deelnemer5,VE.naam,VE2.naam,VE3.naam,VE4.naam,VE5.naam,afkorting,totaaloverall,NoParticipation,ranking,rankingoffset,totaalaverage,totaaltechniekaverage,totaalpresentatieaverage,split,diskwalificatie "
-                    yourparti = yourparti & "from (((((PoomsaeResults PR "
-                    yourparti = yourparti & "left join verenigingen VE on VE.verenigingsnummer=cdbl(PR.vereniging)) "
-                    yourparti = yourparti & "left join verenigingen VE2 on VE2.verenigingsnummer=cdbl(PR.vereniging2)) "
-                    yourparti = yourparti & "left join verenigingen VE3 on VE3.verenigingsnummer=cdbl(PR.vereniging3)) "
-                    yourparti = yourparti & "left join verenigingen VE4 on VE4.verenigingsnummer=cdbl(PR.vereniging4)) "
-                    yourparti = yourparti & "left join verenigingen VE5 on VE5.verenigingsnummer=cdbl(PR.vereniging5)) "
-                    yourparti = yourparti & "left join landen on landen.landcode=VE.landcode "
+                    sql = "Select id,startvolgorde,deelnemer1,deelnemer2,deelnemer3,deelnemer4,deelnemer5,VE.naam,VE2.naam,VE3.naam,VE4.naam,VE5.naam,afkorting,totaaloverall,NoParticipation,ranking,rankingoffset,totaalaverage,totaaltechniekaverage,totaalpresentatieaverage,split,diskwalificatie "
+                    sql = sql & "from (((((PoomsaeResults PR "
+                    sql = sql & "left join verenigingen VE on VE.verenigingsnummer=cdbl(PR.vereniging)) "
+                    sql = sql & "left join verenigingen VE2 on VE2.verenigingsnummer=cdbl(PR.vereniging2)) "
+                    sql = sql & "left join verenigingen VE3 on VE3.verenigingsnummer=cdbl(PR.vereniging3)) "
+                    sql = sql & "left join verenigingen VE4 on VE4.verenigingsnummer=cdbl(PR.vereniging4)) "
+                    sql = sql & "left join verenigingen VE5 on VE5.verenigingsnummer=cdbl(PR.vereniging5)) "
+                    sql = sql & "left join landen on landen.landcode=VE.landcode "
                     ' When a split is chosen, forms 5, 6, 8 and 9 only list rows with team > 0.
                     ' Forms 4, 7 and above 9 are listed regardless of team.
-                    yourparti = yourparti & "where split='" & Replace(SplitAanduiding, "'", "''") & "' and toernooivorm=" & toernooivorm & " and dln='" & Replace(MaincategoryDLN, "'", "''") & "' and ronde=" & Ronde & " and  (((toernooivorm=5 or toernooivorm=6 or toernooivorm=8 or toernooivorm=9) and team>0) or toernooivorm=4 or toernooivorm=7 or toernooivorm>9) and subronde=" & subronde & " order by " & orderby
+                    sql = sql & "where split='" & Replace(SplitAanduiding, "'", "''") & "' and toernooivorm=" & toernooivorm & " and dln='" & Replace(MaincategoryDLN, "'", "''") & "' and ronde=" & Ronde & " and  (((toernooivorm=5 or toernooivorm=6 or toernooivorm=8 or toernooivorm=9) and team>0) or toernooivorm=4 or toernooivorm=7 or toernooivorm>9) and subronde=" & subronde & " order by " & orderby
                 End If
-                yourRecordset = db_toernooi.OpenRecordset(yourparti, DAO.RecordsetTypeEnum.dbOpenDynaset)
+                yourRecordset = db_toernooi.OpenRecordset(sql, DAO.RecordsetTypeEnum.dbOpenDynaset)
                 If IsNothing(yourRecordset) Then
                     yourRecordset.Close()
 
@@ -156,15 +156,15 @@ Public Class TKW_Omroep_standard_2
                             For t = 1 To 5
 
                                 fldname = "Deelnemer" & Trim(CStr(t))
-                                eersteletterdeelnemer = CStr(yourRecordset.Fields(fldname).Value)
+                                deelnemernummer = CStr(yourRecordset.Fields(fldname).Value)
 
 
-                                yourRecordset3.Seek("=", eersteletterdeelnemer)
-                                If Not yourRecordset3.NoMatch Then
+                                yourDeelnemersRecordset.Seek("=", deelnemernummer)
+                                If Not yourDeelnemersRecordset.NoMatch Then
                                     If deelnemer = "" Then
-                                        deelnemer = deelnemer & yourRecordset3.Fields("naam_in_toernooi").Value.ToString
+                                        deelnemer = deelnemer & yourDeelnemersRecordset.Fields("naam_in_toernooi").Value.ToString
                                     Else
-                                        deelnemer = deelnemer & "/" & yourRecordset3.Fields("naam_in_toernooi").Value.ToString
+                                        deelnemer = deelnemer & "/" & yourDeelnemersRecordset.Fields("naam_in_toernooi").Value.ToString
                                     End If
                                 End If
 
@@ -216,8 +216,8 @@ Public Class TKW_Omroep_standard_2
 
                             ' The flag from the club's country is set above. When deelnemer1 is
                             ' found it is set again here, and a null country clears it.
-                            yourRecordset3.Seek("=", yourRecordset.Fields("deelnemer1").Value)
-                            If Not yourRecordset3.NoMatch Then
+                            yourDeelnemersRecordset.Seek("=", yourRecordset.Fields("deelnemer1").Value)
+                            If Not yourDeelnemersRecordset.NoMatch Then
 
                                 If Not IsDBNull(yourRecordset.Fields("afkorting").Value) Then
                                     If (yourRecordset.Fields("afkorting").Value & "") <> "" Then
@@ -233,7 +233,7 @@ Public Class TKW_Omroep_standard_2
                                 ' forms Foto is not assigned here.
                                 If toernooivorm = 4 Or toernooivorm = 7 Or toernooivorm > 9 Then
                                     yourFotoRecordset.Index = "Startnummer"
-                                    yourFotoRecordset.Seek("=", yourRecordset3.Fields("startnummer"))
+                                    yourFotoRecordset.Seek("=", yourDeelnemersRecordset.Fields("startnummer"))
                                     If Not yourFotoRecordset.NoMatch Then
                                         Randomize()
                                         ' Int(100000000 * Rnd() + 1) lies in 1..100000000, so
@@ -342,7 +342,7 @@ Public Class TKW_Omroep_standard_2
                 yourRecordset.Close()
                 sluit(yourToernooiIndexRecordset)
                 sluit(yourFotoRecordset)
-                sluit(yourRecordset3)
+                sluit(yourDeelnemersRecordset)
                 sluit(yourPoomsaeResultsRecordset)
                 sluit(yourLandenRecordset)
                 CloseTournamentDatabase()
@@ -472,7 +472,7 @@ LeesFout:
     Private Sub imgNotOk_click(sender As Object, e As EventArgs)
         ' The sender's Tag is read late-bound and used as a position in CompetitorDetail. It must
         ' match the 0-based order in which FillPanel created the panels.
-        Dim idx As Integer = DirectCast(sender, Object).tag
+        Dim idx As Integer = sender.Tag
 
         Dim sql As String = ""
         Dim yourRecordset As DAO.Recordset = Nothing
@@ -526,7 +526,7 @@ LeesFout:
     End Sub
 
     Private Sub imgOk_click(sender As Object, e As EventArgs)
-        Dim idx As Integer = DirectCast(sender, Object).tag
+        Dim idx As Integer = sender.Tag
 
         Dim sql As String = ""
         Dim yourRecordset As DAO.Recordset = Nothing
