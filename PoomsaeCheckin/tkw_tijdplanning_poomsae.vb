@@ -107,24 +107,22 @@ Friend Class tkw_tijdplanning_poomsae
         ds_temp = db_toernooi.OpenRecordset(sSQL, DAO.RecordsetTypeEnum.dbOpenSnapshot)
 
         If ds_temp.EOF = False Then
-            Dim ds_tempx As DAO.Recordset
             Dim rsTemp1 As DAO.Recordset
 
-            ds_tempx = ds_temp
-            ds_tempx.MoveFirst()
+            ds_temp.MoveFirst()
             teller = 0
             ' Clears entries left by the previously selected court before the new court's
             ' categories are stored.
             Array.Clear(cmbcategoryDLNTaekoPlan, 0, cmbcategoryDLNTaekoPlan.Length)
-            Do Until ds_tempx.EOF
-                sSQL = "Select count(1) as aantal from poomsaeresults where toernooivorm=" & ds_tempx.Fields("toernooivorm").Value & " and dln='" & Replace("" & ds_tempx.Fields("pouledln").Value, "'", "''") & "' "
+            Do Until ds_temp.EOF
+                sSQL = "Select count(1) as aantal from poomsaeresults where toernooivorm=" & ds_temp.Fields("toernooivorm").Value & " and dln='" & Replace("" & ds_temp.Fields("pouledln").Value, "'", "''") & "' "
                 rsTemp1 = db_toernooi.OpenRecordset(sSQL, DAO.RecordsetTypeEnum.dbOpenSnapshot)
                 If rsTemp1.Fields("aantal").Value >= 0 Then
-                    rsTemp.Seek("=", ds_tempx.Fields("Leeftijdcategorie").Value + 1)
+                    rsTemp.Seek("=", ds_temp.Fields("Leeftijdcategorie").Value + 1)
                     ' The slot is the planned order on the court, which is the same 1-based row
                     ' number that TP2_CellClick uses to look the category up.
                     teller = ds_temp.Fields("laatstebaan").Value
-                    cmbcategoryDLNTaekoPlan(teller) = ds_tempx.Fields("pouledln").Value
+                    cmbcategoryDLNTaekoPlan(teller) = ds_temp.Fields("pouledln").Value
                     ' The letter A to D tells which of the four preferred-court fields holds this
                     ' court.
                     If ds_temp.Fields("gewenstebaan").Value = defaultveld Then
@@ -143,9 +141,8 @@ Friend Class tkw_tijdplanning_poomsae
                     End If
                 End If
                 rsTemp1.Close()
-                ds_tempx.MoveNext()
+                ds_temp.MoveNext()
             Loop
-            ds_tempx = Nothing
             ds_temp.Close()
         End If
         sluit(rsTemp)
@@ -233,7 +230,7 @@ Error_Handler:
         Dim scategorystart As String = ""
         Dim caption As String = ""
         Dim aantal As Integer = 0
-        Dim veld As Integer = 0
+        Dim inschrijvingen As Integer = 0
         Dim sSQL As String = ""
         Dim toernooivorm As Integer = 0
         Dim rds As String = ""
@@ -254,76 +251,74 @@ Error_Handler:
 
             Try
                 If ds_temp.EOF = False Then
-                    Dim ds_tempx As DAO.Recordset
                     Dim rsTemp As DAO.Recordset
 
-                    ds_tempx = ds_temp
-                    ds_tempx.MoveFirst()
-                    Do Until ds_tempx.EOF = True
+                    ds_temp.MoveFirst()
+                    Do Until ds_temp.EOF = True
                         ' Builds a two-digit category code from the age category id, for example 7
                         ' gives "107" and then "07", and 42 gives "142" and then "42". This code
                         ' is then looked up in the selected category group.
-                        catid = (ds_tempx.Fields("id").Value + 100).ToString.Substring(1, 2)
+                        catid = (ds_temp.Fields("id").Value + 100).ToString.Substring(1, 2)
                         If SelectedCatgroupData.Contains(catid) = True Then
-                            If ds_tempx.Fields("startdatum").Value = speeldatum Then
+                            If ds_temp.Fields("startdatum").Value = speeldatum Then
                                 ' laatstebaan must lie between 1 and GridSize, because it picks
                                 ' the row directly.
-                                rc = ds_tempx.Fields("laatstebaan").Value
-                                If ds_tempx.Fields("gewenstebaan").Value = defaultveld Then
-                                    aantal = ds_tempx.Fields("partijen1").Value
-                                ElseIf ds_tempx.Fields("gewenstebaan2").Value = defaultveld Then
-                                    aantal = ds_tempx.Fields("partijen2").Value
-                                ElseIf ds_tempx.Fields("gewenstebaan3").Value = defaultveld Then
-                                    aantal = ds_tempx.Fields("partijen3").Value
-                                ElseIf ds_tempx.Fields("gewenstebaan4").Value = defaultveld Then
-                                    aantal = ds_tempx.Fields("partijen4").Value
+                                rc = ds_temp.Fields("laatstebaan").Value
+                                If ds_temp.Fields("gewenstebaan").Value = defaultveld Then
+                                    aantal = ds_temp.Fields("partijen1").Value
+                                ElseIf ds_temp.Fields("gewenstebaan2").Value = defaultveld Then
+                                    aantal = ds_temp.Fields("partijen2").Value
+                                ElseIf ds_temp.Fields("gewenstebaan3").Value = defaultveld Then
+                                    aantal = ds_temp.Fields("partijen3").Value
+                                ElseIf ds_temp.Fields("gewenstebaan4").Value = defaultveld Then
+                                    aantal = ds_temp.Fields("partijen4").Value
                                 End If
-                                scategorystart = ds_tempx.Fields("categorystart").Value
-                                caption = ds_tempx.Fields("fullname").Value
+                                scategorystart = ds_temp.Fields("categorystart").Value
+                                caption = ds_temp.Fields("fullname").Value
 
-                                toernooivorm = ds_tempx.Fields("toernooivorm").Value
+                                toernooivorm = ds_temp.Fields("toernooivorm").Value
                                 ' Converts the participant count into the number of entries. The
                                 ' Integer assignment rounds to the nearest even number, so 7 pair
                                 ' participants become 3.5 and then 4.
                                 If toernooivorm = 5 Or toernooivorm = 8 Then
                                     '5=pair normal, 8=free pair
-                                    veld = ds_tempx.Fields("aantal_deelnemers").Value / 2
+                                    inschrijvingen = ds_temp.Fields("aantal_deelnemers").Value / 2
                                 ElseIf toernooivorm = 6 Then
                                     '6=team normal 
-                                    veld = ds_tempx.Fields("aantal_deelnemers").Value / 3
+                                    inschrijvingen = ds_temp.Fields("aantal_deelnemers").Value / 3
                                 ElseIf toernooivorm = 9 Then
                                     '9=team free
-                                    veld = ds_tempx.Fields("aantal_deelnemers").Value / 5
+                                    inschrijvingen = ds_temp.Fields("aantal_deelnemers").Value / 5
                                 Else
-                                    veld = ds_tempx.Fields("aantal_deelnemers").Value
+                                    inschrijvingen = ds_temp.Fields("aantal_deelnemers").Value
                                 End If
 
 
-                                categorie_dln(rc) = ds_tempx.Fields("pouledln").Value
+                                categorie_dln(rc) = ds_temp.Fields("pouledln").Value
                                 aantal_rondes = 1
-                                rds = " (" & Trim(Int(veld / aantal_rondes)) & " comp.)" & Space(1)
+                                rds = " (" & Trim(Int(inschrijvingen / aantal_rondes)) & " comp.)" & Space(1)
                                 ' A zero partijen2 means the category is not split. Otherwise the
                                 ' row gets the A to D suffix and the match count of the part that
                                 ' runs on this court.
-                                If ds_tempx.Fields("partijen2").Value = 0 Then
+                                If ds_temp.Fields("partijen2").Value = 0 Then
                                     TP2.Rows(rc - 1).Cells(1).Value = caption & rds
                                     TP2.Rows(rc - 1).Cells(3).Value = scategorystart & " (" & Trim(Str(aantal)) & ")"
-                                ElseIf ds_tempx.Fields("partijen2").Value > 0 Then
-                                    If ds_tempx.Fields("gewenstebaan").Value = defaultveld Then
+                                ElseIf ds_temp.Fields("partijen2").Value > 0 Then
+                                    If ds_temp.Fields("gewenstebaan").Value = defaultveld Then
                                         TP2.Rows(rc - 1).Cells(1).Value = caption & rds & "(A)"
-                                        TP2.Rows(rc - 1).Cells(3).Value = scategorystart & " (" & Trim(Str(ds_tempx.Fields("partijen1").Value)) & ")"
+                                        TP2.Rows(rc - 1).Cells(3).Value = scategorystart & " (" & Trim(Str(ds_temp.Fields("partijen1").Value)) & ")"
                                     End If
-                                    If ds_tempx.Fields("gewenstebaan2").Value = defaultveld Then
+                                    If ds_temp.Fields("gewenstebaan2").Value = defaultveld Then
                                         TP2.Rows(rc - 1).Cells(1).Value = caption & rds & "(B)"
-                                        TP2.Rows(rc - 1).Cells(3).Value = scategorystart & " (" & Trim(Str(ds_tempx.Fields("partijen2").Value)) & ")"
+                                        TP2.Rows(rc - 1).Cells(3).Value = scategorystart & " (" & Trim(Str(ds_temp.Fields("partijen2").Value)) & ")"
                                     End If
-                                    If ds_tempx.Fields("gewenstebaan3").Value = defaultveld Then
+                                    If ds_temp.Fields("gewenstebaan3").Value = defaultveld Then
                                         TP2.Rows(rc - 1).Cells(1).Value = caption & rds & "(C)"
-                                        TP2.Rows(rc - 1).Cells(3).Value = scategorystart & " (" & Trim(Str(ds_tempx.Fields("partijen3").Value)) & ")"
+                                        TP2.Rows(rc - 1).Cells(3).Value = scategorystart & " (" & Trim(Str(ds_temp.Fields("partijen3").Value)) & ")"
                                     End If
-                                    If ds_tempx.Fields("gewenstebaan4").Value = defaultveld Then
+                                    If ds_temp.Fields("gewenstebaan4").Value = defaultveld Then
                                         TP2.Rows(rc - 1).Cells(1).Value = caption & rds & "(D)"
-                                        TP2.Rows(rc - 1).Cells(3).Value = scategorystart & " (" & Trim(Str(ds_tempx.Fields("partijen4").Value)) & ")"
+                                        TP2.Rows(rc - 1).Cells(3).Value = scategorystart & " (" & Trim(Str(ds_temp.Fields("partijen4").Value)) & ")"
                                     End If
                                 End If
                                 TP2.Rows(rc - 1).Cells(1).Style.Font = New Font("Verdana", 11)
@@ -332,18 +327,18 @@ Error_Handler:
                                 ' The branch order decides the label. Any secondary court shows
                                 ' "Split" whatever the type, and the type labels appear only on
                                 ' the primary court.
-                                If ds_tempx.Fields("PI.Poomsaetype").Value = 1 And ds_tempx.Fields("gewenstebaan").Value = defaultveld Then
+                                If ds_temp.Fields("PI.Poomsaetype").Value = 1 And ds_temp.Fields("gewenstebaan").Value = defaultveld Then
                                     TP2.Rows(rc - 1).Cells(2).Value = "Elimination"
 
-                                ElseIf ds_tempx.Fields("gewenstebaan2").Value = defaultveld Then
+                                ElseIf ds_temp.Fields("gewenstebaan2").Value = defaultveld Then
                                     TP2.Rows(rc - 1).Cells(2).Value = "Split"
-                                ElseIf ds_tempx.Fields("gewenstebaan3").Value = defaultveld Then
+                                ElseIf ds_temp.Fields("gewenstebaan3").Value = defaultveld Then
                                     TP2.Rows(rc - 1).Cells(2).Value = "Split"
-                                ElseIf ds_tempx.Fields("gewenstebaan4").Value = defaultveld Then
+                                ElseIf ds_temp.Fields("gewenstebaan4").Value = defaultveld Then
                                     TP2.Rows(rc - 1).Cells(2).Value = "Split"
-                                ElseIf ds_tempx.Fields("PI.Poomsaetype").Value = 0 And ds_tempx.Fields("gewenstebaan").Value = defaultveld Then
+                                ElseIf ds_temp.Fields("PI.Poomsaetype").Value = 0 And ds_temp.Fields("gewenstebaan").Value = defaultveld Then
                                     TP2.Rows(rc - 1).Cells(2).Value = "Cut-off"
-                                ElseIf ds_tempx.Fields("PI.Poomsaetype").Value = 2 And ds_tempx.Fields("gewenstebaan").Value = defaultveld Then
+                                ElseIf ds_temp.Fields("PI.Poomsaetype").Value = 2 And ds_temp.Fields("gewenstebaan").Value = defaultveld Then
                                     TP2.Rows(rc - 1).Cells(2).Value = "Cut-off/Elimination"
                                 Else
                                     TP2.Rows(rc - 1).Cells(2).Value = ""
@@ -352,7 +347,7 @@ Error_Handler:
                                 Application.DoEvents()
                             End If
                         End If
-                        ds_tempx.MoveNext()
+                        ds_temp.MoveNext()
                     Loop
                 End If
                 ds_temp.Close()
@@ -391,12 +386,12 @@ Error_Handler:
     ''' </summary>
     Public Sub bereken_planning(ByRef grid As RadGridView)
         Dim ronde As Integer = 0
-        Dim result As Integer = 0
+        Dim rondeslot As Integer = 0
         Dim search_dln As String = ""
         Dim sCombineddln As String = ""
         Dim dln As String = ""
-        Dim catdln As String = ""
-        Dim xcategory As String = ""
+        Dim vormtype As String = ""
+        Dim scategorystart As String = ""
         Dim xdln As String = ""
         Dim sSQL As String = ""
         Dim ix As Integer = 0
@@ -435,42 +430,42 @@ Error_Handler:
                 If rsCAT.NoMatch = False Then
                     catteller = catteller + 1
                     If rsCAT.Fields("toernooivorm").Value = 4 Then
-                        catdln = "Individual"
+                        vormtype = "Individual"
                     End If
                     If rsCAT.Fields("toernooivorm").Value = 5 Then
-                        catdln = "Pair"
+                        vormtype = "Pair"
                     End If
                     If rsCAT.Fields("toernooivorm").Value = 6 Then
-                        catdln = "Team"
+                        vormtype = "Team"
                     End If
                     If rsCAT.Fields("toernooivorm").Value = 7 Then
-                        catdln = "Free Individual"
+                        vormtype = "Free Individual"
                     End If
                     If rsCAT.Fields("toernooivorm").Value = 8 Then
-                        catdln = "Free Pair"
+                        vormtype = "Free Pair"
                     End If
                     If rsCAT.Fields("toernooivorm").Value = 9 Then
-                        catdln = "Free Mixed team"
+                        vormtype = "Free Mixed team"
                     End If
                     If rsCAT.Fields("toernooivorm").Value = 10 Then
-                        catdln = "Speedbreak"
+                        vormtype = "Speedbreak"
                     End If
                     If rsCAT.Fields("toernooivorm").Value = 11 Then
-                        catdln = "Highbreak"
+                        vormtype = "Highbreak"
                     End If
                     If rsCAT.Fields("toernooivorm").Value = 12 Then
-                        catdln = "Freebreak"
+                        vormtype = "Freebreak"
                     End If
 
-                    xcategory = rsCAT.Fields("categorystart").Value
+                    scategorystart = rsCAT.Fields("categorystart").Value
                     If rsCAT.Fields("gewenstebaan").Value = defaultveld Then
-                        .Rows(rc - 1).Cells(3).Value = xcategory & " (" & Trim(Str(rsCAT.Fields("partijen1").Value)) & ")"
+                        .Rows(rc - 1).Cells(3).Value = scategorystart & " (" & Trim(Str(rsCAT.Fields("partijen1").Value)) & ")"
                     ElseIf rsCAT.Fields("gewenstebaan2").Value = defaultveld Then
-                        .Rows(rc - 1).Cells(3).Value = xcategory & " (" & Trim(Str(rsCAT.Fields("partijen2").Value)) & ")"
+                        .Rows(rc - 1).Cells(3).Value = scategorystart & " (" & Trim(Str(rsCAT.Fields("partijen2").Value)) & ")"
                     ElseIf rsCAT.Fields("gewenstebaan3").Value = defaultveld Then
-                        .Rows(rc - 1).Cells(3).Value = xcategory & " (" & Trim(Str(rsCAT.Fields("partijen3").Value)) & ")"
+                        .Rows(rc - 1).Cells(3).Value = scategorystart & " (" & Trim(Str(rsCAT.Fields("partijen3").Value)) & ")"
                     ElseIf rsCAT.Fields("gewenstebaan4").Value = defaultveld Then
-                        .Rows(rc - 1).Cells(3).Value = xcategory & " (" & Trim(Str(rsCAT.Fields("partijen4").Value)) & ")"
+                        .Rows(rc - 1).Cells(3).Value = scategorystart & " (" & Trim(Str(rsCAT.Fields("partijen4").Value)) & ")"
                     End If
                     ' Returns one row per round and subround with its total number of result
                     ' records.
@@ -480,15 +475,15 @@ Error_Handler:
                         rsTemp.MoveFirst()
                         Do While rsTemp.EOF = False
                             aantal = rsTemp.Fields("aantal").Value
-                            ' ronde plus subronde selects the column as 3 plus result. Round 1
+                            ' ronde plus subronde selects the column as 3 plus rondeslot. Round 1
                             ' goes to "1st Round" at index 4, and round 3 subround 2 goes to
                             ' "Extra 2" at index 8. This is the same mapping that TP2_CellClick
                             ' reverses.
-                            result = rsTemp.Fields("Ronde").Value + rsTemp.Fields("subronde").Value
+                            rondeslot = rsTemp.Fields("Ronde").Value + rsTemp.Fields("subronde").Value
                             ' On a secondary court of a split category only the first round is
                             ' shown. Later rounds appear only on the primary court.
-                            If defaultveld = rsCAT.Fields("gewenstebaan").Value Or ((defaultveld = rsCAT.Fields("gewenstebaan2").Value Or defaultveld = rsCAT.Fields("gewenstebaan3").Value Or defaultveld = rsCAT.Fields("gewenstebaan4").Value) And result = 1) Then
-                                .Rows(rc - 1).Cells(8 - (5 - result)).Value = aantal
+                            If defaultveld = rsCAT.Fields("gewenstebaan").Value Or ((defaultveld = rsCAT.Fields("gewenstebaan2").Value Or defaultveld = rsCAT.Fields("gewenstebaan3").Value Or defaultveld = rsCAT.Fields("gewenstebaan4").Value) And rondeslot = 1) Then
+                                .Rows(rc - 1).Cells(8 - (5 - rondeslot)).Value = aantal
                                 If rsTemp.Fields("Ronde").Value < 3 Or rsTemp.Fields("Ronde").Value = 3 Then
                                     ' Counts entries that are still open, meaning unranked, not
                                     ' marked as not participating and not disqualified.
@@ -501,32 +496,32 @@ Error_Handler:
                                     ' The field name is built from the round slot, for example
                                     ' afgedruktR2 for "2nd Round", so the table needs an
                                     ' afgedruktR column for every slot from 1 to 5.
-                                    If rsCAT.Fields("afgedruktR" + result.ToString).Value = True Then
-                                        .Rows(rc - 1).Cells(8 - (5 - result)).Style.BackColor = System.Drawing.ColorTranslator.FromOle(&H5AA800) 'Dark Green'
-                                        .Rows(rc - 1).Cells(8 - (5 - result)).Style.ForeColor = Color.White
+                                    If rsCAT.Fields("afgedruktR" + rondeslot.ToString).Value = True Then
+                                        .Rows(rc - 1).Cells(8 - (5 - rondeslot)).Style.BackColor = System.Drawing.ColorTranslator.FromOle(&H5AA800) 'Dark Green'
+                                        .Rows(rc - 1).Cells(8 - (5 - rondeslot)).Style.ForeColor = Color.White
                                     Else
-                                        .Rows(rc - 1).Cells(8 - (5 - result)).Style.BackColor = System.Drawing.Color.Magenta
-                                        .Rows(rc - 1).Cells(8 - (5 - result)).Style.ForeColor = Color.White
+                                        .Rows(rc - 1).Cells(8 - (5 - rondeslot)).Style.BackColor = System.Drawing.Color.Magenta
+                                        .Rows(rc - 1).Cells(8 - (5 - rondeslot)).Style.ForeColor = Color.White
                                     End If
                                 ElseIf rsCat1.Fields("aantal").Value > 0 Then
                                     If rsCat1.Fields("aantal").Value = aantal Then
-                                        .Rows(rc - 1).Cells(8 - (5 - result)).Style.BackColor = System.Drawing.Color.Red
-                                        .Rows(rc - 1).Cells(8 - (5 - result)).Style.ForeColor = Color.White
+                                        .Rows(rc - 1).Cells(8 - (5 - rondeslot)).Style.BackColor = System.Drawing.Color.Red
+                                        .Rows(rc - 1).Cells(8 - (5 - rondeslot)).Style.ForeColor = Color.White
                                         ' All entries are still open, so the cell shows open over
                                         ' total, for example "8/8".
-                                        .Rows(rc - 1).Cells(8 - (5 - result)).Value = Trim(Str(rsCat1.Fields("aantal").Value)) & "/" & Trim(Str(aantal))
+                                        .Rows(rc - 1).Cells(8 - (5 - rondeslot)).Value = Trim(Str(rsCat1.Fields("aantal").Value)) & "/" & Trim(Str(aantal))
                                     ElseIf (aantal <> rsCat1.Fields("aantal").Value) Then
-                                        .Rows(rc - 1).Cells(8 - (5 - result)).Style.BackColor = System.Drawing.Color.Blue
-                                        .Rows(rc - 1).Cells(8 - (5 - result)).Style.ForeColor = Color.White
+                                        .Rows(rc - 1).Cells(8 - (5 - rondeslot)).Style.BackColor = System.Drawing.Color.Blue
+                                        .Rows(rc - 1).Cells(8 - (5 - rondeslot)).Style.ForeColor = Color.White
                                         ' The cell shows finished over total, for example 8
                                         ' entries with 3 open gives "5/8".
-                                        .Rows(rc - 1).Cells(8 - (5 - result)).Value = Trim(Str(aantal - rsCat1.Fields("aantal").Value)) & "/" & Trim(Str(aantal))
+                                        .Rows(rc - 1).Cells(8 - (5 - rondeslot)).Value = Trim(Str(aantal - rsCat1.Fields("aantal").Value)) & "/" & Trim(Str(aantal))
                                     End If
                                     ' Yellow overrides red or blue. TP2_CellClick recognises the
                                     ' elimination round by exactly this yellow-on-black pair.
-                                    If result = 3 And rsCAT.Fields("Poomsaetype").Value > 1 Then
-                                        .Rows(rc - 1).Cells(8 - (5 - result)).Style.BackColor = System.Drawing.Color.Yellow
-                                        .Rows(rc - 1).Cells(8 - (5 - result)).Style.ForeColor = Color.Black
+                                    If rondeslot = 3 And rsCAT.Fields("Poomsaetype").Value > 1 Then
+                                        .Rows(rc - 1).Cells(8 - (5 - rondeslot)).Style.BackColor = System.Drawing.Color.Yellow
+                                        .Rows(rc - 1).Cells(8 - (5 - rondeslot)).Style.ForeColor = Color.Black
                                     End If
                                 End If
                             End If
