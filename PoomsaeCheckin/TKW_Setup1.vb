@@ -14,7 +14,7 @@ Public Class TKW_Setup1
         Dim datum As String = ""
         Dim fmtDatum As String = ""
         Dim tot As String = ""
-        Dim s1 As String = ""
+        Dim van As String = ""
         On Error Resume Next
         functions.OpenCentraldatabase()
         cmbToernooi.Items.Clear()
@@ -34,14 +34,14 @@ Public Class TKW_Setup1
                     If Err.Number <> 0 Then GoTo igvelden
                     If Not IsDBNull(ds_main.Fields("naam").Value) Then
 
-                        s1 = ds_main.Fields("start").Value
+                        van = ds_main.Fields("start").Value
                         tot = (ds_main.Fields("finale").Value)
 
-                        If s1 = tot Then
-                            datum = Format(CDate(s1), fmtDatum)
-                        ElseIf s1 <> tot Then
+                        If van = tot Then
+                            datum = Format(CDate(van), fmtDatum)
+                        ElseIf van <> tot Then
                             ' For multi-day tournaments, for example "12-10 upto 13-10".
-                            datum = Format(CDate(s1), "dd-MM") & Space(1) & "upto" & Space(1) & Format(CDate(tot), "dd-MM")
+                            datum = Format(CDate(van), "dd-MM") & Space(1) & "upto" & Space(1) & Format(CDate(tot), "dd-MM")
                         End If
                         ' The label prefix is the id plus 100, trimmed to its last two characters,
                         ' giving a two-digit code: id 7 becomes "107", shown as "07"; id 123
@@ -366,7 +366,7 @@ test_hardware_error:
     ''' Any change to the folder text clears the saved tournament id to 0 in memory and in the ini
     ''' file.
     ''' </summary>
-    Private Sub RadBrowseEditor1_ValueChanged(sender As Object, e As System.EventArgs) Handles txtDatadir.ValueChanged
+    Private Sub txtDatadir_ValueChanged(sender As Object, e As System.EventArgs) Handles txtDatadir.ValueChanged
         Inifile.SetValue("Algemeen", "TaekoPlan Datafolder", txtDatadir.Value)
         toernooiid = 0
         Inifile.SetValue("Algemeen", "toernooiid", 0)
