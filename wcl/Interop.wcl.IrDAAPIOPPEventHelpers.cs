@@ -26,14 +26,14 @@ namespace wcl
         
         public IwclIrDADiscoveryXEvents_OnStartedEventHandler m_OnStartedDelegate;
         
-        public void OnComplete(wclIrDADevicesX a)
+        public void OnComplete(wclIrDADevicesX devices)
         {
             // Reading the field into a local once means a delegate cleared between the null check
             // and the call cannot cause a null invocation.
             IwclIrDADiscoveryXEvents_OnCompleteEventHandler eventDelegate = this.m_OnCompleteDelegate;
             if ((eventDelegate != null))
             {
-                eventDelegate(a);
+                eventDelegate(devices);
             }
         }
         
@@ -490,21 +490,21 @@ namespace wcl
         /// <summary>
         /// Both arguments are forwarded unchanged. This wrapper gives them no meaning.
         /// </summary>
-        public void OnOBEXProgress(int a, int b)
+        public void OnOBEXProgress(int position, int size)
         {
             IwclOPPClientXEvents_OnOBEXProgressEventHandler eventDelegate = this.m_OnOBEXProgressDelegate;
             if ((eventDelegate != null))
             {
-                eventDelegate(a, b);
+                eventDelegate(position, size);
             }
         }
         
-        public void OnOBEXPutComplete(int a)
+        public void OnOBEXPutComplete(int error)
         {
             IwclOPPClientXEvents_OnOBEXPutCompleteEventHandler eventDelegate = this.m_OnOBEXPutCompleteDelegate;
             if ((eventDelegate != null))
             {
-                eventDelegate(a);
+                eventDelegate(error);
             }
         }
         
@@ -517,21 +517,21 @@ namespace wcl
             }
         }
         
-        public void OnOBEXConnect(int a)
+        public void OnOBEXConnect(int error)
         {
             IwclOPPClientXEvents_OnOBEXConnectEventHandler eventDelegate = this.m_OnOBEXConnectDelegate;
             if ((eventDelegate != null))
             {
-                eventDelegate(a);
+                eventDelegate(error);
             }
         }
         
-        public void OnConnect(int a)
+        public void OnConnect(int error)
         {
             IwclOPPClientXEvents_OnConnectEventHandler eventDelegate = this.m_OnConnectDelegate;
             if ((eventDelegate != null))
             {
-                eventDelegate(a);
+                eventDelegate(error);
             }
         }
         
@@ -547,12 +547,12 @@ namespace wcl
         /// <summary>
         /// The object argument is passed through as received, with no conversion.
         /// </summary>
-        public void OnOBEXGetComplete(int a, object b)
+        public void OnOBEXGetComplete(int error, object stream)
         {
             IwclOPPClientXEvents_OnOBEXGetCompleteEventHandler eventDelegate = this.m_OnOBEXGetCompleteDelegate;
             if ((eventDelegate != null))
             {
-                eventDelegate(a, b);
+                eventDelegate(error, stream);
             }
         }
 

@@ -24,10 +24,10 @@ namespace wcl
         /// </summary>
         private void Init()
         {
-            IConnectionPoint pConnectionPoint = null;
-            Guid tmpVar = new Guid(new byte[] { 0xA7, 0x1A, 0x34, 0x79, 0x82, 0xE1, 0x8D, 0x46, 0xA9, 0xCB, 0xA5, 0x88, 0x3D, 0x79, 0xE1, 0xB0 });
-            m_ConnectionPointContainer.FindConnectionPoint(ref tmpVar, out pConnectionPoint);
-            m_ConnectionPoint = (IConnectionPoint)pConnectionPoint;
+            IConnectionPoint connectionPoint = null;
+            Guid eventsGuid = new Guid(new byte[] { 0xA7, 0x1A, 0x34, 0x79, 0x82, 0xE1, 0x8D, 0x46, 0xA9, 0xCB, 0xA5, 0x88, 0x3D, 0x79, 0xE1, 0xB0 });
+            m_ConnectionPointContainer.FindConnectionPoint(ref eventsGuid, out connectionPoint);
+            m_ConnectionPoint = (IConnectionPoint)connectionPoint;
             m_aEventSinkHelpers = new System.Collections.ArrayList();
         }
 
@@ -169,9 +169,9 @@ namespace wcl
         /// <summary>
         /// Only casts the container; the connection point lookup waits for the first add.
         /// </summary>
-        public IwclBluetoothDiscoveryXEvents_EventProvider(object ConnectionPointContainerObject)
+        public IwclBluetoothDiscoveryXEvents_EventProvider(object connectionPointContainer)
         {
-            m_ConnectionPointContainer = (IConnectionPointContainer)ConnectionPointContainerObject;
+            m_ConnectionPointContainer = (IConnectionPointContainer)connectionPointContainer;
         }
 
         public void Dispose() {

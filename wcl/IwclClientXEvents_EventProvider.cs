@@ -17,11 +17,11 @@ namespace wcl
         /// </summary>
         private void Init()
         {
-            IConnectionPoint connectionPointRef = null;
+            IConnectionPoint connectionPoint = null;
             // Interface ID of the outgoing interface whose connection point is requested.
-            Guid riid = new Guid(new byte[] { 0x7d, 0xc3, 0x12, 90, 0xbc, 0x4a, 50, 0x4a, 0xb3, 0x6f, 0xbc, 0x8d, 0xd3, 0x2b, 10, 0xd3 });
-            this.m_ConnectionPointContainer.FindConnectionPoint(ref riid, out connectionPointRef);
-            this.m_ConnectionPoint = (IConnectionPoint) connectionPointRef;
+            Guid eventsGuid = new Guid(new byte[] { 0x7d, 0xc3, 0x12, 90, 0xbc, 0x4a, 50, 0x4a, 0xb3, 0x6f, 0xbc, 0x8d, 0xd3, 0x2b, 10, 0xd3 });
+            this.m_ConnectionPointContainer.FindConnectionPoint(ref eventsGuid, out connectionPoint);
+            this.m_ConnectionPoint = (IConnectionPoint) connectionPoint;
             this.m_aEventSinkHelpers = new ArrayList();
         }
 
@@ -38,13 +38,13 @@ namespace wcl
                 {
                     this.Init();
                 }
-                IwclClientXEvents_SinkHelper targetObject = new IwclClientXEvents_SinkHelper();
+                IwclClientXEvents_SinkHelper sinkHelper = new IwclClientXEvents_SinkHelper();
                 int pdwCookie = 0;
                 // If Advise throws, the sink has not yet been added to the list.
-                this.m_ConnectionPoint.Advise(targetObject, out pdwCookie);
-                targetObject.m_dwCookie = pdwCookie;
-                targetObject.m_OnDataDelegate = newDelegate;
-                this.m_aEventSinkHelpers.Add(targetObject);
+                this.m_ConnectionPoint.Advise(sinkHelper, out pdwCookie);
+                sinkHelper.m_dwCookie = pdwCookie;
+                sinkHelper.m_OnDataDelegate = newDelegate;
+                this.m_aEventSinkHelpers.Add(sinkHelper);
             }
         }
 
@@ -56,17 +56,17 @@ namespace wcl
         {
             lock (this)
             {
-                IwclClientXEvents_SinkHelper helper2;
+                IwclClientXEvents_SinkHelper sinkHelper;
                 if (this.m_aEventSinkHelpers != null)
                 {
                     int count = this.m_aEventSinkHelpers.Count;
                     for (int i = 0; i < count; i++)
                     {
-                        helper2 = (IwclClientXEvents_SinkHelper) this.m_aEventSinkHelpers[i];
-                        if ((helper2.m_OnDataDelegate != null) && object.Equals(helper2.m_OnDataDelegate, oldDelegate))
+                        sinkHelper = (IwclClientXEvents_SinkHelper) this.m_aEventSinkHelpers[i];
+                        if ((sinkHelper.m_OnDataDelegate != null) && object.Equals(sinkHelper.m_OnDataDelegate, oldDelegate))
                         {
                             this.m_aEventSinkHelpers.RemoveAt(i);
-                            this.m_ConnectionPoint.Unadvise(helper2.m_dwCookie);
+                            this.m_ConnectionPoint.Unadvise(sinkHelper.m_dwCookie);
                             // count was read before RemoveAt, so 1 means the list is now empty.
                             // The connection point is then released, and the next add runs Init
                             // again.
@@ -96,12 +96,12 @@ namespace wcl
                 {
                     this.Init();
                 }
-                IwclClientXEvents_SinkHelper targetObject = new IwclClientXEvents_SinkHelper();
+                IwclClientXEvents_SinkHelper sinkHelper = new IwclClientXEvents_SinkHelper();
                 int pdwCookie = 0;
-                this.m_ConnectionPoint.Advise(targetObject, out pdwCookie);
-                targetObject.m_dwCookie = pdwCookie;
-                targetObject.m_OnConnectDelegate = newDelegate;
-                this.m_aEventSinkHelpers.Add(targetObject);
+                this.m_ConnectionPoint.Advise(sinkHelper, out pdwCookie);
+                sinkHelper.m_dwCookie = pdwCookie;
+                sinkHelper.m_OnConnectDelegate = newDelegate;
+                this.m_aEventSinkHelpers.Add(sinkHelper);
             }
         }
 
@@ -112,17 +112,17 @@ namespace wcl
         {
             lock (this)
             {
-                IwclClientXEvents_SinkHelper helper2;
+                IwclClientXEvents_SinkHelper sinkHelper;
                 if (this.m_aEventSinkHelpers != null)
                 {
                     int count = this.m_aEventSinkHelpers.Count;
                     for (int i = 0; i < count; i++)
                     {
-                        helper2 = (IwclClientXEvents_SinkHelper) this.m_aEventSinkHelpers[i];
-                        if ((helper2.m_OnConnectDelegate != null) && object.Equals(helper2.m_OnConnectDelegate, oldDelegate))
+                        sinkHelper = (IwclClientXEvents_SinkHelper) this.m_aEventSinkHelpers[i];
+                        if ((sinkHelper.m_OnConnectDelegate != null) && object.Equals(sinkHelper.m_OnConnectDelegate, oldDelegate))
                         {
                             this.m_aEventSinkHelpers.RemoveAt(i);
-                            this.m_ConnectionPoint.Unadvise(helper2.m_dwCookie);
+                            this.m_ConnectionPoint.Unadvise(sinkHelper.m_dwCookie);
                             if (count <= 1)
                             {
                                 Marshal.ReleaseComObject(this.m_ConnectionPoint);
@@ -147,12 +147,12 @@ namespace wcl
                 {
                     this.Init();
                 }
-                IwclClientXEvents_SinkHelper targetObject = new IwclClientXEvents_SinkHelper();
+                IwclClientXEvents_SinkHelper sinkHelper = new IwclClientXEvents_SinkHelper();
                 int pdwCookie = 0;
-                this.m_ConnectionPoint.Advise(targetObject, out pdwCookie);
-                targetObject.m_dwCookie = pdwCookie;
-                targetObject.m_OnDisconnectDelegate = newDelegate;
-                this.m_aEventSinkHelpers.Add(targetObject);
+                this.m_ConnectionPoint.Advise(sinkHelper, out pdwCookie);
+                sinkHelper.m_dwCookie = pdwCookie;
+                sinkHelper.m_OnDisconnectDelegate = newDelegate;
+                this.m_aEventSinkHelpers.Add(sinkHelper);
             }
         }
 
@@ -163,17 +163,17 @@ namespace wcl
         {
             lock (this)
             {
-                IwclClientXEvents_SinkHelper helper2;
+                IwclClientXEvents_SinkHelper sinkHelper;
                 if (this.m_aEventSinkHelpers != null)
                 {
                     int count = this.m_aEventSinkHelpers.Count;
                     for (int i = 0; i < count; i++)
                     {
-                        helper2 = (IwclClientXEvents_SinkHelper) this.m_aEventSinkHelpers[i];
-                        if ((helper2.m_OnDisconnectDelegate != null) && object.Equals(helper2.m_OnDisconnectDelegate, oldDelegate))
+                        sinkHelper = (IwclClientXEvents_SinkHelper) this.m_aEventSinkHelpers[i];
+                        if ((sinkHelper.m_OnDisconnectDelegate != null) && object.Equals(sinkHelper.m_OnDisconnectDelegate, oldDelegate))
                         {
                             this.m_aEventSinkHelpers.RemoveAt(i);
-                            this.m_ConnectionPoint.Unadvise(helper2.m_dwCookie);
+                            this.m_ConnectionPoint.Unadvise(sinkHelper.m_dwCookie);
                             if (count <= 1)
                             {
                                 Marshal.ReleaseComObject(this.m_ConnectionPoint);
@@ -191,9 +191,9 @@ namespace wcl
         /// Only stores the container. No connection point is sought until the first handler is
         /// added.
         /// </summary>
-        public IwclClientXEvents_EventProvider(object ConnectionPointContainerObj)
+        public IwclClientXEvents_EventProvider(object connectionPointContainer)
         {
-            this.m_ConnectionPointContainer = (IConnectionPointContainer) ConnectionPointContainerObj;
+            this.m_ConnectionPointContainer = (IConnectionPointContainer) connectionPointContainer;
         }
 
         /// <summary>

@@ -29,11 +29,11 @@ namespace wcl
         /// </summary>
         private void Init()
         {
-            IConnectionPoint pConnectionPoint = null;
+            IConnectionPoint connectionPoint = null;
             // IID of the source interface whose connection point receives the sinks.
-            Guid tmpVar = new Guid(new byte[] { 0x3E, 0x58, 0x8D, 0xB5, 0xCD, 0x24, 0x1B, 0x45, 0x9B, 0x31, 0x4B, 0xCE, 0xF6, 0x61, 0x69, 0xFA });
-            m_ConnectionPointContainer.FindConnectionPoint(ref tmpVar, out pConnectionPoint);
-            m_ConnectionPoint = (IConnectionPoint)pConnectionPoint;
+            Guid eventsGuid = new Guid(new byte[] { 0x3E, 0x58, 0x8D, 0xB5, 0xCD, 0x24, 0x1B, 0x45, 0x9B, 0x31, 0x4B, 0xCE, 0xF6, 0x61, 0x69, 0xFA });
+            m_ConnectionPointContainer.FindConnectionPoint(ref eventsGuid, out connectionPoint);
+            m_ConnectionPoint = (IConnectionPoint)connectionPoint;
             m_aEventSinkHelpers = new System.Collections.ArrayList();
         }
 
@@ -774,9 +774,9 @@ namespace wcl
         /// Only casts the container; the connection point is looked up at the first add. An object
         /// that is not a connection point container throws InvalidCastException here.
         /// </summary>
-        public IwclFTPClientXEvents_EventProvider(object ConnectionPointContainerObject)
+        public IwclFTPClientXEvents_EventProvider(object connectionPointContainer)
         {
-            m_ConnectionPointContainer = (IConnectionPointContainer)ConnectionPointContainerObject;
+            m_ConnectionPointContainer = (IConnectionPointContainer)connectionPointContainer;
         }
 
         public void Dispose() {

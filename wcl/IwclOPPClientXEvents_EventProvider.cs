@@ -5,7 +5,7 @@ internal sealed partial class IwclOPPClientXEvents_EventProvider : IwclOPPClient
   /// Each subscription gets its own sink and its own Advise cookie, so adding the same handler
   /// twice gives two sinks and two calls per event.
   /// </summary>
-  public void add_OnOBEXProgress(IwclOPPClientXEvents_OnOBEXProgressEventHandler x) {
+  public void add_OnOBEXProgress(IwclOPPClientXEvents_OnOBEXProgressEventHandler handler) {
     System.Object obj;
     IwclOPPClientXEvents_SinkHelper sink;
     int cookie;
@@ -26,7 +26,7 @@ internal sealed partial class IwclOPPClientXEvents_EventProvider : IwclOPPClient
       sink.m_dwCookie = cookie;
       // The sink receives every event of the interface but forwards only the kind whose delegate
       // is set here.
-      sink.m_OnOBEXProgressDelegate = x;
+      sink.m_OnOBEXProgressDelegate = handler;
       m_aEventSinkHelpers.Add(sink);
     }
     finally {
@@ -35,10 +35,10 @@ internal sealed partial class IwclOPPClientXEvents_EventProvider : IwclOPPClient
   }
 
   /// <summary>
-  /// Removes only the first sink whose delegate equals x. A handler that was never added, or a call
+  /// Removes only the first sink whose delegate equals handler. A handler that was never added, or a call
   /// after teardown, does nothing.
   /// </summary>
-  public void remove_OnOBEXProgress(IwclOPPClientXEvents_OnOBEXProgressEventHandler x) {
+  public void remove_OnOBEXProgress(IwclOPPClientXEvents_OnOBEXProgressEventHandler handler) {
     System.Object obj;
     int i;
     int nCount;
@@ -52,7 +52,7 @@ internal sealed partial class IwclOPPClientXEvents_EventProvider : IwclOPPClient
         nCount = m_aEventSinkHelpers.Count;
         for (i=0; i<nCount; i++) {
           sink = (IwclOPPClientXEvents_SinkHelper)m_aEventSinkHelpers[i];
-          if (sink.m_OnOBEXProgressDelegate != null && sink.m_OnOBEXProgressDelegate.Equals(x)) {
+          if (sink.m_OnOBEXProgressDelegate != null && sink.m_OnOBEXProgressDelegate.Equals(handler)) {
             // The loop must stop right after RemoveAt: later indices have shifted and nCount is
             // stale.
             m_aEventSinkHelpers.RemoveAt(i);
@@ -77,7 +77,7 @@ internal sealed partial class IwclOPPClientXEvents_EventProvider : IwclOPPClient
   /// <summary>
   /// Same pattern as OnOBEXProgress; this sink forwards only put-complete events.
   /// </summary>
-  public void add_OnOBEXPutComplete(IwclOPPClientXEvents_OnOBEXPutCompleteEventHandler x) {
+  public void add_OnOBEXPutComplete(IwclOPPClientXEvents_OnOBEXPutCompleteEventHandler handler) {
     System.Object obj;
     IwclOPPClientXEvents_SinkHelper sink;
     int cookie;
@@ -91,7 +91,7 @@ internal sealed partial class IwclOPPClientXEvents_EventProvider : IwclOPPClient
       cookie = 0;
       m_ConnectionPoint.Advise(sink, out cookie);
       sink.m_dwCookie = cookie;
-      sink.m_OnOBEXPutCompleteDelegate = x;
+      sink.m_OnOBEXPutCompleteDelegate = handler;
       m_aEventSinkHelpers.Add(sink);
     }
     finally {
@@ -103,7 +103,7 @@ internal sealed partial class IwclOPPClientXEvents_EventProvider : IwclOPPClient
   /// The last removal of any OPP event kind releases the shared connection point, not only the last
   /// put-complete one.
   /// </summary>
-  public void remove_OnOBEXPutComplete(IwclOPPClientXEvents_OnOBEXPutCompleteEventHandler x) {
+  public void remove_OnOBEXPutComplete(IwclOPPClientXEvents_OnOBEXPutCompleteEventHandler handler) {
     System.Object obj;
     int i;
     int nCount;
@@ -115,7 +115,7 @@ internal sealed partial class IwclOPPClientXEvents_EventProvider : IwclOPPClient
         nCount = m_aEventSinkHelpers.Count;
         for (i=0; i<nCount; i++) {
           sink = (IwclOPPClientXEvents_SinkHelper)m_aEventSinkHelpers[i];
-          if (sink.m_OnOBEXPutCompleteDelegate != null && sink.m_OnOBEXPutCompleteDelegate.Equals(x)) {
+          if (sink.m_OnOBEXPutCompleteDelegate != null && sink.m_OnOBEXPutCompleteDelegate.Equals(handler)) {
             m_aEventSinkHelpers.RemoveAt(i);
             m_ConnectionPoint.Unadvise(sink.m_dwCookie);
             if (nCount <= 1) {
@@ -136,7 +136,7 @@ internal sealed partial class IwclOPPClientXEvents_EventProvider : IwclOPPClient
   /// <summary>
   /// Same pattern as OnOBEXProgress; this sink forwards only OBEX disconnect events.
   /// </summary>
-  public void add_OnOBEXDisconnect(IwclOPPClientXEvents_OnOBEXDisconnectEventHandler x) {
+  public void add_OnOBEXDisconnect(IwclOPPClientXEvents_OnOBEXDisconnectEventHandler handler) {
     System.Object obj;
     IwclOPPClientXEvents_SinkHelper sink;
     int cookie;
@@ -150,7 +150,7 @@ internal sealed partial class IwclOPPClientXEvents_EventProvider : IwclOPPClient
       cookie = 0;
       m_ConnectionPoint.Advise(sink, out cookie);
       sink.m_dwCookie = cookie;
-      sink.m_OnOBEXDisconnectDelegate = x;
+      sink.m_OnOBEXDisconnectDelegate = handler;
       m_aEventSinkHelpers.Add(sink);
     }
     finally {
@@ -161,7 +161,7 @@ internal sealed partial class IwclOPPClientXEvents_EventProvider : IwclOPPClient
   /// <summary>
   /// Removes one matching sink; duplicates added earlier stay subscribed.
   /// </summary>
-  public void remove_OnOBEXDisconnect(IwclOPPClientXEvents_OnOBEXDisconnectEventHandler x) {
+  public void remove_OnOBEXDisconnect(IwclOPPClientXEvents_OnOBEXDisconnectEventHandler handler) {
     System.Object obj;
     int i;
     int nCount;
@@ -173,7 +173,7 @@ internal sealed partial class IwclOPPClientXEvents_EventProvider : IwclOPPClient
         nCount = m_aEventSinkHelpers.Count;
         for (i=0; i<nCount; i++) {
           sink = (IwclOPPClientXEvents_SinkHelper)m_aEventSinkHelpers[i];
-          if (sink.m_OnOBEXDisconnectDelegate != null && sink.m_OnOBEXDisconnectDelegate.Equals(x)) {
+          if (sink.m_OnOBEXDisconnectDelegate != null && sink.m_OnOBEXDisconnectDelegate.Equals(handler)) {
             m_aEventSinkHelpers.RemoveAt(i);
             m_ConnectionPoint.Unadvise(sink.m_dwCookie);
             if (nCount <= 1) {
@@ -194,7 +194,7 @@ internal sealed partial class IwclOPPClientXEvents_EventProvider : IwclOPPClient
   /// <summary>
   /// Same pattern as OnOBEXProgress; this sink forwards only OBEX connect events.
   /// </summary>
-  public void add_OnOBEXConnect(IwclOPPClientXEvents_OnOBEXConnectEventHandler x) {
+  public void add_OnOBEXConnect(IwclOPPClientXEvents_OnOBEXConnectEventHandler handler) {
     System.Object obj;
     IwclOPPClientXEvents_SinkHelper sink;
     int cookie;
@@ -208,7 +208,7 @@ internal sealed partial class IwclOPPClientXEvents_EventProvider : IwclOPPClient
       cookie = 0;
       m_ConnectionPoint.Advise(sink, out cookie);
       sink.m_dwCookie = cookie;
-      sink.m_OnOBEXConnectDelegate = x;
+      sink.m_OnOBEXConnectDelegate = handler;
       m_aEventSinkHelpers.Add(sink);
     }
     finally {
@@ -216,7 +216,7 @@ internal sealed partial class IwclOPPClientXEvents_EventProvider : IwclOPPClient
     }
   }
 
-  public void remove_OnOBEXConnect(IwclOPPClientXEvents_OnOBEXConnectEventHandler x) {
+  public void remove_OnOBEXConnect(IwclOPPClientXEvents_OnOBEXConnectEventHandler handler) {
     System.Object obj;
     int i;
     int nCount;
@@ -228,7 +228,7 @@ internal sealed partial class IwclOPPClientXEvents_EventProvider : IwclOPPClient
         nCount = m_aEventSinkHelpers.Count;
         for (i=0; i<nCount; i++) {
           sink = (IwclOPPClientXEvents_SinkHelper)m_aEventSinkHelpers[i];
-          if (sink.m_OnOBEXConnectDelegate != null && sink.m_OnOBEXConnectDelegate.Equals(x)) {
+          if (sink.m_OnOBEXConnectDelegate != null && sink.m_OnOBEXConnectDelegate.Equals(handler)) {
             m_aEventSinkHelpers.RemoveAt(i);
             m_ConnectionPoint.Unadvise(sink.m_dwCookie);
             if (nCount <= 1) {
@@ -249,7 +249,7 @@ internal sealed partial class IwclOPPClientXEvents_EventProvider : IwclOPPClient
   /// <summary>
   /// Same pattern as OnOBEXProgress; this sink forwards only connect events.
   /// </summary>
-  public void add_OnConnect(IwclOPPClientXEvents_OnConnectEventHandler x) {
+  public void add_OnConnect(IwclOPPClientXEvents_OnConnectEventHandler handler) {
     System.Object obj;
     IwclOPPClientXEvents_SinkHelper sink;
     int cookie;
@@ -263,7 +263,7 @@ internal sealed partial class IwclOPPClientXEvents_EventProvider : IwclOPPClient
       cookie = 0;
       m_ConnectionPoint.Advise(sink, out cookie);
       sink.m_dwCookie = cookie;
-      sink.m_OnConnectDelegate = x;
+      sink.m_OnConnectDelegate = handler;
       m_aEventSinkHelpers.Add(sink);
     }
     finally {
@@ -271,7 +271,7 @@ internal sealed partial class IwclOPPClientXEvents_EventProvider : IwclOPPClient
     }
   }
 
-  public void remove_OnConnect(IwclOPPClientXEvents_OnConnectEventHandler x) {
+  public void remove_OnConnect(IwclOPPClientXEvents_OnConnectEventHandler handler) {
     System.Object obj;
     int i;
     int nCount;
@@ -283,7 +283,7 @@ internal sealed partial class IwclOPPClientXEvents_EventProvider : IwclOPPClient
         nCount = m_aEventSinkHelpers.Count;
         for (i=0; i<nCount; i++) {
           sink = (IwclOPPClientXEvents_SinkHelper)m_aEventSinkHelpers[i];
-          if (sink.m_OnConnectDelegate != null && sink.m_OnConnectDelegate.Equals(x)) {
+          if (sink.m_OnConnectDelegate != null && sink.m_OnConnectDelegate.Equals(handler)) {
             m_aEventSinkHelpers.RemoveAt(i);
             m_ConnectionPoint.Unadvise(sink.m_dwCookie);
             if (nCount <= 1) {
@@ -304,7 +304,7 @@ internal sealed partial class IwclOPPClientXEvents_EventProvider : IwclOPPClient
   /// <summary>
   /// Same pattern as OnOBEXProgress; this sink forwards only disconnect events.
   /// </summary>
-  public void add_OnDisconnect(IwclOPPClientXEvents_OnDisconnectEventHandler x) {
+  public void add_OnDisconnect(IwclOPPClientXEvents_OnDisconnectEventHandler handler) {
     System.Object obj;
     IwclOPPClientXEvents_SinkHelper sink;
     int cookie;
@@ -318,7 +318,7 @@ internal sealed partial class IwclOPPClientXEvents_EventProvider : IwclOPPClient
       cookie = 0;
       m_ConnectionPoint.Advise(sink, out cookie);
       sink.m_dwCookie = cookie;
-      sink.m_OnDisconnectDelegate = x;
+      sink.m_OnDisconnectDelegate = handler;
       m_aEventSinkHelpers.Add(sink);
     }
     finally {
@@ -326,7 +326,7 @@ internal sealed partial class IwclOPPClientXEvents_EventProvider : IwclOPPClient
     }
   }
 
-  public void remove_OnDisconnect(IwclOPPClientXEvents_OnDisconnectEventHandler x) {
+  public void remove_OnDisconnect(IwclOPPClientXEvents_OnDisconnectEventHandler handler) {
     System.Object obj;
     int i;
     int nCount;
@@ -338,7 +338,7 @@ internal sealed partial class IwclOPPClientXEvents_EventProvider : IwclOPPClient
         nCount = m_aEventSinkHelpers.Count;
         for (i=0; i<nCount; i++) {
           sink = (IwclOPPClientXEvents_SinkHelper)m_aEventSinkHelpers[i];
-          if (sink.m_OnDisconnectDelegate != null && sink.m_OnDisconnectDelegate.Equals(x)) {
+          if (sink.m_OnDisconnectDelegate != null && sink.m_OnDisconnectDelegate.Equals(handler)) {
             m_aEventSinkHelpers.RemoveAt(i);
             m_ConnectionPoint.Unadvise(sink.m_dwCookie);
             if (nCount <= 1) {
@@ -359,7 +359,7 @@ internal sealed partial class IwclOPPClientXEvents_EventProvider : IwclOPPClient
   /// <summary>
   /// Same pattern as OnOBEXProgress; this sink forwards only get-complete events.
   /// </summary>
-  public void add_OnOBEXGetComplete(IwclOPPClientXEvents_OnOBEXGetCompleteEventHandler x) {
+  public void add_OnOBEXGetComplete(IwclOPPClientXEvents_OnOBEXGetCompleteEventHandler handler) {
     System.Object obj;
     IwclOPPClientXEvents_SinkHelper sink;
     int cookie;
@@ -373,7 +373,7 @@ internal sealed partial class IwclOPPClientXEvents_EventProvider : IwclOPPClient
       cookie = 0;
       m_ConnectionPoint.Advise(sink, out cookie);
       sink.m_dwCookie = cookie;
-      sink.m_OnOBEXGetCompleteDelegate = x;
+      sink.m_OnOBEXGetCompleteDelegate = handler;
       m_aEventSinkHelpers.Add(sink);
     }
     finally {
@@ -381,7 +381,7 @@ internal sealed partial class IwclOPPClientXEvents_EventProvider : IwclOPPClient
     }
   }
 
-  public void remove_OnOBEXGetComplete(IwclOPPClientXEvents_OnOBEXGetCompleteEventHandler x) {
+  public void remove_OnOBEXGetComplete(IwclOPPClientXEvents_OnOBEXGetCompleteEventHandler handler) {
     System.Object obj;
     int i;
     int nCount;
@@ -393,7 +393,7 @@ internal sealed partial class IwclOPPClientXEvents_EventProvider : IwclOPPClient
         nCount = m_aEventSinkHelpers.Count;
         for (i=0; i<nCount; i++) {
           sink = (IwclOPPClientXEvents_SinkHelper)m_aEventSinkHelpers[i];
-          if (sink.m_OnOBEXGetCompleteDelegate != null && sink.m_OnOBEXGetCompleteDelegate.Equals(x)) {
+          if (sink.m_OnOBEXGetCompleteDelegate != null && sink.m_OnOBEXGetCompleteDelegate.Equals(handler)) {
             m_aEventSinkHelpers.RemoveAt(i);
             m_ConnectionPoint.Unadvise(sink.m_dwCookie);
             if (nCount <= 1) {
@@ -415,14 +415,14 @@ internal sealed partial class IwclOPPClientXEvents_EventProvider : IwclOPPClient
   /// Every event kind shares this single connection point and a single sink list.
   /// </summary>
   private void Init() {
-    System.Runtime.InteropServices.ComTypes.IConnectionPoint tmp;
-    System.Guid g;
-    tmp = null;
+    System.Runtime.InteropServices.ComTypes.IConnectionPoint connectionPoint;
+    System.Guid eventsGuid;
+    connectionPoint = null;
     // These bytes are the event interface GUID in System.Guid byte order. If they do not match an
     // interface the COM object exposes, FindConnectionPoint throws.
-    g = new System.Guid(new byte []{37, 241, 8, 118, 144, 35, 8, 68, 184, 106, 57, 216, 145, 3, 39, 48});
-    m_ConnectionPointContainer.FindConnectionPoint(ref g, out tmp);
-    m_ConnectionPoint = (System.Runtime.InteropServices.ComTypes.IConnectionPoint)tmp;
+    eventsGuid = new System.Guid(new byte []{37, 241, 8, 118, 144, 35, 8, 68, 184, 106, 57, 216, 145, 3, 39, 48});
+    m_ConnectionPointContainer.FindConnectionPoint(ref eventsGuid, out connectionPoint);
+    m_ConnectionPoint = (System.Runtime.InteropServices.ComTypes.IConnectionPoint)connectionPoint;
     m_aEventSinkHelpers = new System.Collections.ArrayList();
   }
 

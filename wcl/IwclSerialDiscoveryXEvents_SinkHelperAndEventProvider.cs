@@ -60,14 +60,14 @@ internal sealed partial class IwclSerialDiscoveryXEvents_EventProvider : IwclSer
   /// Creates the sink list together with the connection point, so both are null or both are set.
   /// </summary>
   private void Init() {
-    System.Runtime.InteropServices.ComTypes.IConnectionPoint tmp;
-    System.Guid g;
-    tmp = null;
+    System.Runtime.InteropServices.ComTypes.IConnectionPoint connectionPoint;
+    System.Guid eventsGuid;
+    connectionPoint = null;
     // GUID of the serial discovery event interface; if it does not match the object,
     // FindConnectionPoint throws.
-    g = new System.Guid(new byte []{22, 41, 204, 155, 122, 110, 109, 76, 165, 195, 7, 55, 177, 61, 79, 161});
-    m_ConnectionPointContainer.FindConnectionPoint(ref g, out tmp);
-    m_ConnectionPoint = (System.Runtime.InteropServices.ComTypes.IConnectionPoint)tmp;
+    eventsGuid = new System.Guid(new byte []{22, 41, 204, 155, 122, 110, 109, 76, 165, 195, 7, 55, 177, 61, 79, 161});
+    m_ConnectionPointContainer.FindConnectionPoint(ref eventsGuid, out connectionPoint);
+    m_ConnectionPoint = (System.Runtime.InteropServices.ComTypes.IConnectionPoint)connectionPoint;
     m_aEventSinkHelpers = new System.Collections.ArrayList();
   }
 
@@ -75,7 +75,7 @@ internal sealed partial class IwclSerialDiscoveryXEvents_EventProvider : IwclSer
   /// Each handler gets its own sink and Advise cookie. The connection point is fetched on the first
   /// add or after a full teardown.
   /// </summary>
-  public void add_OnStarted(IwclSerialDiscoveryXEvents_OnStartedEventHandler x) {
+  public void add_OnStarted(IwclSerialDiscoveryXEvents_OnStartedEventHandler handler) {
     System.Object obj;
     IwclSerialDiscoveryXEvents_SinkHelper sink;
     int cookie;
@@ -90,7 +90,7 @@ internal sealed partial class IwclSerialDiscoveryXEvents_EventProvider : IwclSer
       cookie = 0;
       m_ConnectionPoint.Advise(sink, out cookie);
       sink.m_dwCookie = cookie;
-      sink.m_OnStartedDelegate = x;
+      sink.m_OnStartedDelegate = handler;
       m_aEventSinkHelpers.Add(sink);
     }
     finally {
@@ -102,7 +102,7 @@ internal sealed partial class IwclSerialDiscoveryXEvents_EventProvider : IwclSer
   /// Only the first sink with an equal delegate is removed. Unknown handlers, and calls made after
   /// teardown, are ignored.
   /// </summary>
-  public void remove_OnStarted(IwclSerialDiscoveryXEvents_OnStartedEventHandler x) {
+  public void remove_OnStarted(IwclSerialDiscoveryXEvents_OnStartedEventHandler handler) {
     System.Object obj;
     int i;
     int nCount;
@@ -115,7 +115,7 @@ internal sealed partial class IwclSerialDiscoveryXEvents_EventProvider : IwclSer
         nCount = m_aEventSinkHelpers.Count;
         for (i=0; i<nCount; i++) {
           sink = (IwclSerialDiscoveryXEvents_SinkHelper)m_aEventSinkHelpers[i];
-          if (sink.m_OnStartedDelegate != null && sink.m_OnStartedDelegate.Equals(x)) {
+          if (sink.m_OnStartedDelegate != null && sink.m_OnStartedDelegate.Equals(handler)) {
             // Break after RemoveAt: the indices have shifted and nCount no longer matches.
             m_aEventSinkHelpers.RemoveAt(i);
             m_ConnectionPoint.Unadvise(sink.m_dwCookie);
@@ -139,7 +139,7 @@ internal sealed partial class IwclSerialDiscoveryXEvents_EventProvider : IwclSer
   /// <summary>
   /// Same pattern as OnStarted; this sink forwards only stop events.
   /// </summary>
-  public void add_OnStopped(IwclSerialDiscoveryXEvents_OnStoppedEventHandler x) {
+  public void add_OnStopped(IwclSerialDiscoveryXEvents_OnStoppedEventHandler handler) {
     System.Object obj;
     IwclSerialDiscoveryXEvents_SinkHelper sink;
     int cookie;
@@ -153,7 +153,7 @@ internal sealed partial class IwclSerialDiscoveryXEvents_EventProvider : IwclSer
       cookie = 0;
       m_ConnectionPoint.Advise(sink, out cookie);
       sink.m_dwCookie = cookie;
-      sink.m_OnStoppedDelegate = x;
+      sink.m_OnStoppedDelegate = handler;
       m_aEventSinkHelpers.Add(sink);
     }
     finally {
@@ -161,7 +161,7 @@ internal sealed partial class IwclSerialDiscoveryXEvents_EventProvider : IwclSer
     }
   }
 
-  public void remove_OnStopped(IwclSerialDiscoveryXEvents_OnStoppedEventHandler x) {
+  public void remove_OnStopped(IwclSerialDiscoveryXEvents_OnStoppedEventHandler handler) {
     System.Object obj;
     int i;
     int nCount;
@@ -173,7 +173,7 @@ internal sealed partial class IwclSerialDiscoveryXEvents_EventProvider : IwclSer
         nCount = m_aEventSinkHelpers.Count;
         for (i=0; i<nCount; i++) {
           sink = (IwclSerialDiscoveryXEvents_SinkHelper)m_aEventSinkHelpers[i];
-          if (sink.m_OnStoppedDelegate != null && sink.m_OnStoppedDelegate.Equals(x)) {
+          if (sink.m_OnStoppedDelegate != null && sink.m_OnStoppedDelegate.Equals(handler)) {
             m_aEventSinkHelpers.RemoveAt(i);
             m_ConnectionPoint.Unadvise(sink.m_dwCookie);
             if (nCount <= 1) {
@@ -194,7 +194,7 @@ internal sealed partial class IwclSerialDiscoveryXEvents_EventProvider : IwclSer
   /// <summary>
   /// Same pattern as OnStarted; this sink forwards only device-found events.
   /// </summary>
-  public void add_OnDeviceFound(IwclSerialDiscoveryXEvents_OnDeviceFoundEventHandler x) {
+  public void add_OnDeviceFound(IwclSerialDiscoveryXEvents_OnDeviceFoundEventHandler handler) {
     System.Object obj;
     IwclSerialDiscoveryXEvents_SinkHelper sink;
     int cookie;
@@ -208,7 +208,7 @@ internal sealed partial class IwclSerialDiscoveryXEvents_EventProvider : IwclSer
       cookie = 0;
       m_ConnectionPoint.Advise(sink, out cookie);
       sink.m_dwCookie = cookie;
-      sink.m_OnDeviceFoundDelegate = x;
+      sink.m_OnDeviceFoundDelegate = handler;
       m_aEventSinkHelpers.Add(sink);
     }
     finally {
@@ -216,7 +216,7 @@ internal sealed partial class IwclSerialDiscoveryXEvents_EventProvider : IwclSer
     }
   }
 
-  public void remove_OnDeviceFound(IwclSerialDiscoveryXEvents_OnDeviceFoundEventHandler x) {
+  public void remove_OnDeviceFound(IwclSerialDiscoveryXEvents_OnDeviceFoundEventHandler handler) {
     System.Object obj;
     int i;
     int nCount;
@@ -228,7 +228,7 @@ internal sealed partial class IwclSerialDiscoveryXEvents_EventProvider : IwclSer
         nCount = m_aEventSinkHelpers.Count;
         for (i=0; i<nCount; i++) {
           sink = (IwclSerialDiscoveryXEvents_SinkHelper)m_aEventSinkHelpers[i];
-          if (sink.m_OnDeviceFoundDelegate != null && sink.m_OnDeviceFoundDelegate.Equals(x)) {
+          if (sink.m_OnDeviceFoundDelegate != null && sink.m_OnDeviceFoundDelegate.Equals(handler)) {
             m_aEventSinkHelpers.RemoveAt(i);
             m_ConnectionPoint.Unadvise(sink.m_dwCookie);
             if (nCount <= 1) {
@@ -249,7 +249,7 @@ internal sealed partial class IwclSerialDiscoveryXEvents_EventProvider : IwclSer
   /// <summary>
   /// Same pattern as OnStarted; this sink forwards only device-lost events.
   /// </summary>
-  public void add_OnDeviceLost(IwclSerialDiscoveryXEvents_OnDeviceLostEventHandler x) {
+  public void add_OnDeviceLost(IwclSerialDiscoveryXEvents_OnDeviceLostEventHandler handler) {
     System.Object obj;
     IwclSerialDiscoveryXEvents_SinkHelper sink;
     int cookie;
@@ -263,7 +263,7 @@ internal sealed partial class IwclSerialDiscoveryXEvents_EventProvider : IwclSer
       cookie = 0;
       m_ConnectionPoint.Advise(sink, out cookie);
       sink.m_dwCookie = cookie;
-      sink.m_OnDeviceLostDelegate = x;
+      sink.m_OnDeviceLostDelegate = handler;
       m_aEventSinkHelpers.Add(sink);
     }
     finally {
@@ -271,7 +271,7 @@ internal sealed partial class IwclSerialDiscoveryXEvents_EventProvider : IwclSer
     }
   }
 
-  public void remove_OnDeviceLost(IwclSerialDiscoveryXEvents_OnDeviceLostEventHandler x) {
+  public void remove_OnDeviceLost(IwclSerialDiscoveryXEvents_OnDeviceLostEventHandler handler) {
     System.Object obj;
     int i;
     int nCount;
@@ -283,7 +283,7 @@ internal sealed partial class IwclSerialDiscoveryXEvents_EventProvider : IwclSer
         nCount = m_aEventSinkHelpers.Count;
         for (i=0; i<nCount; i++) {
           sink = (IwclSerialDiscoveryXEvents_SinkHelper)m_aEventSinkHelpers[i];
-          if (sink.m_OnDeviceLostDelegate != null && sink.m_OnDeviceLostDelegate.Equals(x)) {
+          if (sink.m_OnDeviceLostDelegate != null && sink.m_OnDeviceLostDelegate.Equals(handler)) {
             m_aEventSinkHelpers.RemoveAt(i);
             m_ConnectionPoint.Unadvise(sink.m_dwCookie);
             if (nCount <= 1) {

@@ -21,11 +21,11 @@ namespace wcl
                     this.Init();
                 }
                 IwclWiFiManagerXEvents_SinkHelper sinkHelper = new IwclWiFiManagerXEvents_SinkHelper();
-                int pdw = 0;
+                int cookie = 0;
                 // The cookie returned here is the only way to detach this sink later. It is kept
                 // on the helper for Unadvise.
-                this.m_ConnectionPoint.Advise(sinkHelper, out pdw);
-                sinkHelper.m_dwCookie = pdw;
+                this.m_ConnectionPoint.Advise(sinkHelper, out cookie);
+                sinkHelper.m_dwCookie = cookie;
                 sinkHelper.m_OnClosedDelegate = handler;
                 this.m_aEventSinkHelpers.Add(sinkHelper);
             }
@@ -44,15 +44,15 @@ namespace wcl
                 {
                     // This count covers helpers for every event kind, not just closed-handlers.
                     int count = this.m_aEventSinkHelpers.Count;
-                    int num2 = 0;
+                    int i = 0;
                     if (0 < count)
                     {
                         while (true)
                         {
-                            IwclWiFiManagerXEvents_SinkHelper helper = (IwclWiFiManagerXEvents_SinkHelper)this.m_aEventSinkHelpers[num2];
+                            IwclWiFiManagerXEvents_SinkHelper helper = (IwclWiFiManagerXEvents_SinkHelper)this.m_aEventSinkHelpers[i];
                             if ((helper.m_OnClosedDelegate != null) && helper.m_OnClosedDelegate.Equals(handler))
                             {
-                                this.m_aEventSinkHelpers.RemoveAt(num2);
+                                this.m_aEventSinkHelpers.RemoveAt(i);
                                 this.m_ConnectionPoint.Unadvise(helper.m_dwCookie);
                                 // The count was taken before RemoveAt, so 1 means the list is now
                                 // empty. The connection point is then released, and the next add
@@ -65,8 +65,8 @@ namespace wcl
                                 }
                                 break;
                             }
-                            num2++;
-                            if (num2 >= count)
+                            i++;
+                            if (i >= count)
                             {
                                 break;
                             }
@@ -85,9 +85,9 @@ namespace wcl
                     this.Init();
                 }
                 IwclWiFiManagerXEvents_SinkHelper sinkHelper = new IwclWiFiManagerXEvents_SinkHelper();
-                int pdw = 0;
-                this.m_ConnectionPoint.Advise(sinkHelper, out pdw);
-                sinkHelper.m_dwCookie = pdw;
+                int cookie = 0;
+                this.m_ConnectionPoint.Advise(sinkHelper, out cookie);
+                sinkHelper.m_dwCookie = cookie;
                 sinkHelper.m_OnOpenedDelegate = handler;
                 this.m_aEventSinkHelpers.Add(sinkHelper);
             }
@@ -104,15 +104,15 @@ namespace wcl
                 if (this.m_aEventSinkHelpers != null)
                 {
                     int count = this.m_aEventSinkHelpers.Count;
-                    int num2 = 0;
+                    int i = 0;
                     if (0 < count)
                     {
                         while (true)
                         {
-                            IwclWiFiManagerXEvents_SinkHelper helper = (IwclWiFiManagerXEvents_SinkHelper)this.m_aEventSinkHelpers[num2];
+                            IwclWiFiManagerXEvents_SinkHelper helper = (IwclWiFiManagerXEvents_SinkHelper)this.m_aEventSinkHelpers[i];
                             if ((helper.m_OnOpenedDelegate != null) && helper.m_OnOpenedDelegate.Equals(handler))
                             {
-                                this.m_aEventSinkHelpers.RemoveAt(num2);
+                                this.m_aEventSinkHelpers.RemoveAt(i);
                                 this.m_ConnectionPoint.Unadvise(helper.m_dwCookie);
                                 if (count <= 1)
                                 {
@@ -122,8 +122,8 @@ namespace wcl
                                 }
                                 break;
                             }
-                            num2++;
-                            if (num2 >= count)
+                            i++;
+                            if (i >= count)
                             {
                                 break;
                             }
@@ -142,9 +142,9 @@ namespace wcl
                     this.Init();
                 }
                 IwclWiFiManagerXEvents_SinkHelper sinkHelper = new IwclWiFiManagerXEvents_SinkHelper();
-                int pdw = 0;
-                this.m_ConnectionPoint.Advise(sinkHelper, out pdw);
-                sinkHelper.m_dwCookie = pdw;
+                int cookie = 0;
+                this.m_ConnectionPoint.Advise(sinkHelper, out cookie);
+                sinkHelper.m_dwCookie = cookie;
                 sinkHelper.m_OnConnectedDelegate = handler;
                 this.m_aEventSinkHelpers.Add(sinkHelper);
             }
@@ -161,15 +161,15 @@ namespace wcl
                 if (this.m_aEventSinkHelpers != null)
                 {
                     int count = this.m_aEventSinkHelpers.Count;
-                    int num2 = 0;
+                    int i = 0;
                     if (0 < count)
                     {
                         while (true)
                         {
-                            IwclWiFiManagerXEvents_SinkHelper helper = (IwclWiFiManagerXEvents_SinkHelper)this.m_aEventSinkHelpers[num2];
+                            IwclWiFiManagerXEvents_SinkHelper helper = (IwclWiFiManagerXEvents_SinkHelper)this.m_aEventSinkHelpers[i];
                             if ((helper.m_OnConnectedDelegate != null) && helper.m_OnConnectedDelegate.Equals(handler))
                             {
-                                this.m_aEventSinkHelpers.RemoveAt(num2);
+                                this.m_aEventSinkHelpers.RemoveAt(i);
                                 this.m_ConnectionPoint.Unadvise(helper.m_dwCookie);
                                 if (count <= 1)
                                 {
@@ -179,8 +179,8 @@ namespace wcl
                                 }
                                 break;
                             }
-                            num2++;
-                            if (num2 >= count)
+                            i++;
+                            if (i >= count)
                             {
                                 break;
                             }
@@ -199,9 +199,9 @@ namespace wcl
                     this.Init();
                 }
                 IwclWiFiManagerXEvents_SinkHelper sinkHelper = new IwclWiFiManagerXEvents_SinkHelper();
-                int pdw = 0;
-                this.m_ConnectionPoint.Advise(sinkHelper, out pdw);
-                sinkHelper.m_dwCookie = pdw;
+                int cookie = 0;
+                this.m_ConnectionPoint.Advise(sinkHelper, out cookie);
+                sinkHelper.m_dwCookie = cookie;
                 sinkHelper.m_OnDisconnectedDelegate = handler;
                 this.m_aEventSinkHelpers.Add(sinkHelper);
             }
@@ -218,15 +218,15 @@ namespace wcl
                 if (this.m_aEventSinkHelpers != null)
                 {
                     int count = this.m_aEventSinkHelpers.Count;
-                    int num2 = 0;
+                    int i = 0;
                     if (0 < count)
                     {
                         while (true)
                         {
-                            IwclWiFiManagerXEvents_SinkHelper helper = (IwclWiFiManagerXEvents_SinkHelper)this.m_aEventSinkHelpers[num2];
+                            IwclWiFiManagerXEvents_SinkHelper helper = (IwclWiFiManagerXEvents_SinkHelper)this.m_aEventSinkHelpers[i];
                             if ((helper.m_OnDisconnectedDelegate != null) && helper.m_OnDisconnectedDelegate.Equals(handler))
                             {
-                                this.m_aEventSinkHelpers.RemoveAt(num2);
+                                this.m_aEventSinkHelpers.RemoveAt(i);
                                 this.m_ConnectionPoint.Unadvise(helper.m_dwCookie);
                                 if (count <= 1)
                                 {
@@ -236,8 +236,8 @@ namespace wcl
                                 }
                                 break;
                             }
-                            num2++;
-                            if (num2 >= count)
+                            i++;
+                            if (i >= count)
                             {
                                 break;
                             }
@@ -268,14 +268,14 @@ namespace wcl
 
         private void Init()
         {
-            System.Runtime.InteropServices.ComTypes.IConnectionPoint ppCP = null;
+            System.Runtime.InteropServices.ComTypes.IConnectionPoint connectionPoint = null;
             // Interface ID of the event interface whose connection point is requested, given in
             // Guid byte order.
-            Guid riid = new Guid(new byte[] { 
+            Guid eventsGuid = new Guid(new byte[] { 
                 0x77, 0xfc, 9, 0x98, 0x87, 0xd0, 0xec, 0x41, 0x9b, 0x52, 190, 0xd5, 0xda, 0xd1, 0xfd, 0xec
              });
-            this.m_ConnectionPointContainer.FindConnectionPoint(ref riid, out ppCP);
-            this.m_ConnectionPoint = ppCP;
+            this.m_ConnectionPointContainer.FindConnectionPoint(ref eventsGuid, out connectionPoint);
+            this.m_ConnectionPoint = connectionPoint;
             // A fresh list is created each time because removing the last handler sets it to null.
             this.m_aEventSinkHelpers = new System.Collections.ArrayList();
         }

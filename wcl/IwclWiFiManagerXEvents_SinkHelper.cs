@@ -26,17 +26,17 @@ public sealed class IwclWiFiManagerXEvents_SinkHelper : IwclWiFiManagerXEvents {
   }
 
   /// <summary>
-  /// SSID and Band are passed through unchanged; a sink without this delegate ignores the call.
+  /// guid and reason are passed through unchanged; a sink without this delegate ignores the call.
   /// </summary>
-  public void OnConnected(string SSID, int Band) {
+  public void OnConnected(string guid, int reason) {
     if (m_OnConnectedDelegate != null) {
-      m_OnConnectedDelegate(SSID, Band);
+      m_OnConnectedDelegate(guid, reason);
     }
   }
 
-  public void OnDisconnected(string SSID, int Band) {
+  public void OnDisconnected(string guid, int reason) {
     if (m_OnDisconnectedDelegate != null) {
-      m_OnDisconnectedDelegate(SSID, Band);
+      m_OnDisconnectedDelegate(guid, reason);
     }
   }
 
