@@ -27,7 +27,7 @@ namespace wcl
             IConnectionPoint connectionPoint = null;
             Guid eventsGuid = new Guid(new byte[] { 0xA7, 0x1A, 0x34, 0x79, 0x82, 0xE1, 0x8D, 0x46, 0xA9, 0xCB, 0xA5, 0x88, 0x3D, 0x79, 0xE1, 0xB0 });
             m_ConnectionPointContainer.FindConnectionPoint(ref eventsGuid, out connectionPoint);
-            m_ConnectionPoint = (IConnectionPoint)connectionPoint;
+            m_ConnectionPoint = connectionPoint;
             m_aEventSinkHelpers = new System.Collections.ArrayList();
         }
 

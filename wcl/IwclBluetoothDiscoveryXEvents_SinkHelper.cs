@@ -20,14 +20,14 @@ namespace wcl
         {
             // An event of a kind with no handler set on this sink is ignored.
             if (m_OnDiscoveryCompleteDelegate != null) {
-                m_OnDiscoveryCompleteDelegate((wclBluetoothRadioX)radio, (wclBluetoothDevicesX)devices);
+                m_OnDiscoveryCompleteDelegate(radio, devices);
             }
         }
 
         public void OnDiscoveryStarted(wclBluetoothRadioX radio)
         {
             if (m_OnDiscoveryStartedDelegate != null) {
-                m_OnDiscoveryStartedDelegate((wclBluetoothRadioX)radio);
+                m_OnDiscoveryStartedDelegate(radio);
             }
         }
 

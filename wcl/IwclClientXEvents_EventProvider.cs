@@ -21,7 +21,7 @@ namespace wcl
             // Interface ID of the outgoing interface whose connection point is requested.
             Guid eventsGuid = new Guid(new byte[] { 0x7d, 0xc3, 0x12, 90, 0xbc, 0x4a, 50, 0x4a, 0xb3, 0x6f, 0xbc, 0x8d, 0xd3, 0x2b, 10, 0xd3 });
             this.m_ConnectionPointContainer.FindConnectionPoint(ref eventsGuid, out connectionPoint);
-            this.m_ConnectionPoint = (IConnectionPoint) connectionPoint;
+            this.m_ConnectionPoint = connectionPoint;
             this.m_aEventSinkHelpers = new ArrayList();
         }
 

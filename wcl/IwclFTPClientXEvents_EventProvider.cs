@@ -33,7 +33,7 @@ namespace wcl
             // IID of the source interface whose connection point receives the sinks.
             Guid eventsGuid = new Guid(new byte[] { 0x3E, 0x58, 0x8D, 0xB5, 0xCD, 0x24, 0x1B, 0x45, 0x9B, 0x31, 0x4B, 0xCE, 0xF6, 0x61, 0x69, 0xFA });
             m_ConnectionPointContainer.FindConnectionPoint(ref eventsGuid, out connectionPoint);
-            m_ConnectionPoint = (IConnectionPoint)connectionPoint;
+            m_ConnectionPoint = connectionPoint;
             m_aEventSinkHelpers = new System.Collections.ArrayList();
         }
 

@@ -422,7 +422,7 @@ internal sealed partial class IwclOPPClientXEvents_EventProvider : IwclOPPClient
     // interface the COM object exposes, FindConnectionPoint throws.
     eventsGuid = new System.Guid(new byte []{37, 241, 8, 118, 144, 35, 8, 68, 184, 106, 57, 216, 145, 3, 39, 48});
     m_ConnectionPointContainer.FindConnectionPoint(ref eventsGuid, out connectionPoint);
-    m_ConnectionPoint = (System.Runtime.InteropServices.ComTypes.IConnectionPoint)connectionPoint;
+    m_ConnectionPoint = connectionPoint;
     m_aEventSinkHelpers = new System.Collections.ArrayList();
   }
 

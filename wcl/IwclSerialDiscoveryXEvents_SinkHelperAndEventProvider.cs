@@ -67,7 +67,7 @@ internal sealed partial class IwclSerialDiscoveryXEvents_EventProvider : IwclSer
     // FindConnectionPoint throws.
     eventsGuid = new System.Guid(new byte []{22, 41, 204, 155, 122, 110, 109, 76, 165, 195, 7, 55, 177, 61, 79, 161});
     m_ConnectionPointContainer.FindConnectionPoint(ref eventsGuid, out connectionPoint);
-    m_ConnectionPoint = (System.Runtime.InteropServices.ComTypes.IConnectionPoint)connectionPoint;
+    m_ConnectionPoint = connectionPoint;
     m_aEventSinkHelpers = new System.Collections.ArrayList();
   }
 

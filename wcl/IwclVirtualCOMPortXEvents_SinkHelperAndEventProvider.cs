@@ -26,7 +26,7 @@ internal sealed partial class IwclVirtualCOMPortXEvents_EventProvider : IwclVirt
     // FindConnectionPoint throws.
     eventsGuid = new System.Guid(new byte []{126, 221, 140, 164, 16, 96, 226, 68, 155, 189, 154, 213, 187, 176, 194, 124});
     m_ConnectionPointContainer.FindConnectionPoint(ref eventsGuid, out connectionPoint);
-    m_ConnectionPoint = (System.Runtime.InteropServices.ComTypes.IConnectionPoint)connectionPoint;
+    m_ConnectionPoint = connectionPoint;
     m_aEventSinkHelpers = new System.Collections.ArrayList();
   }
 
