@@ -6,13 +6,11 @@ internal sealed partial class IwclOPPClientXEvents_EventProvider : IwclOPPClient
   /// twice gives two sinks and two calls per event.
   /// </summary>
   public void add_OnOBEXProgress(IwclOPPClientXEvents_OnOBEXProgressEventHandler handler) {
-    System.Object obj;
     IwclOPPClientXEvents_SinkHelper sink;
     int cookie;
-    obj = this;
     // Adds and removes lock on this instance, so they run one at a time, also against any outside
     // code that locks the provider.
-    System.Threading.Monitor.Enter(obj);
+    System.Threading.Monitor.Enter(this);
     try {
       // The connection point is looked up on the first add, and again after the last remove nulls
       // it.
@@ -30,7 +28,7 @@ internal sealed partial class IwclOPPClientXEvents_EventProvider : IwclOPPClient
       m_aEventSinkHelpers.Add(sink);
     }
     finally {
-      System.Threading.Monitor.Exit(obj);
+      System.Threading.Monitor.Exit(this);
     }
   }
 
@@ -39,12 +37,10 @@ internal sealed partial class IwclOPPClientXEvents_EventProvider : IwclOPPClient
   /// after teardown, does nothing.
   /// </summary>
   public void remove_OnOBEXProgress(IwclOPPClientXEvents_OnOBEXProgressEventHandler handler) {
-    System.Object obj;
     int i;
     int nCount;
     IwclOPPClientXEvents_SinkHelper sink;
-    obj = this;
-    System.Threading.Monitor.Enter(obj);
+    System.Threading.Monitor.Enter(this);
     try {
       if (m_aEventSinkHelpers != null) {
         // Count is read before RemoveAt, so nCount <= 1 below means the list has just become
@@ -70,7 +66,7 @@ internal sealed partial class IwclOPPClientXEvents_EventProvider : IwclOPPClient
       }
     }
     finally {
-      System.Threading.Monitor.Exit(obj);
+      System.Threading.Monitor.Exit(this);
     }
   }
 
@@ -78,11 +74,9 @@ internal sealed partial class IwclOPPClientXEvents_EventProvider : IwclOPPClient
   /// Same pattern as OnOBEXProgress; this sink forwards only put-complete events.
   /// </summary>
   public void add_OnOBEXPutComplete(IwclOPPClientXEvents_OnOBEXPutCompleteEventHandler handler) {
-    System.Object obj;
     IwclOPPClientXEvents_SinkHelper sink;
     int cookie;
-    obj = this;
-    System.Threading.Monitor.Enter(obj);
+    System.Threading.Monitor.Enter(this);
     try {
       if (m_ConnectionPoint == null) {
         Init();
@@ -95,7 +89,7 @@ internal sealed partial class IwclOPPClientXEvents_EventProvider : IwclOPPClient
       m_aEventSinkHelpers.Add(sink);
     }
     finally {
-      System.Threading.Monitor.Exit(obj);
+      System.Threading.Monitor.Exit(this);
     }
   }
 
@@ -104,12 +98,10 @@ internal sealed partial class IwclOPPClientXEvents_EventProvider : IwclOPPClient
   /// put-complete one.
   /// </summary>
   public void remove_OnOBEXPutComplete(IwclOPPClientXEvents_OnOBEXPutCompleteEventHandler handler) {
-    System.Object obj;
     int i;
     int nCount;
     IwclOPPClientXEvents_SinkHelper sink;
-    obj = this;
-    System.Threading.Monitor.Enter(obj);
+    System.Threading.Monitor.Enter(this);
     try {
       if (m_aEventSinkHelpers != null) {
         nCount = m_aEventSinkHelpers.Count;
@@ -129,7 +121,7 @@ internal sealed partial class IwclOPPClientXEvents_EventProvider : IwclOPPClient
       }
     }
     finally {
-      System.Threading.Monitor.Exit(obj);
+      System.Threading.Monitor.Exit(this);
     }
   }
 
@@ -137,11 +129,9 @@ internal sealed partial class IwclOPPClientXEvents_EventProvider : IwclOPPClient
   /// Same pattern as OnOBEXProgress; this sink forwards only OBEX disconnect events.
   /// </summary>
   public void add_OnOBEXDisconnect(IwclOPPClientXEvents_OnOBEXDisconnectEventHandler handler) {
-    System.Object obj;
     IwclOPPClientXEvents_SinkHelper sink;
     int cookie;
-    obj = this;
-    System.Threading.Monitor.Enter(obj);
+    System.Threading.Monitor.Enter(this);
     try {
       if (m_ConnectionPoint == null) {
         Init();
@@ -154,7 +144,7 @@ internal sealed partial class IwclOPPClientXEvents_EventProvider : IwclOPPClient
       m_aEventSinkHelpers.Add(sink);
     }
     finally {
-      System.Threading.Monitor.Exit(obj);
+      System.Threading.Monitor.Exit(this);
     }
   }
 
@@ -162,12 +152,10 @@ internal sealed partial class IwclOPPClientXEvents_EventProvider : IwclOPPClient
   /// Removes one matching sink; duplicates added earlier stay subscribed.
   /// </summary>
   public void remove_OnOBEXDisconnect(IwclOPPClientXEvents_OnOBEXDisconnectEventHandler handler) {
-    System.Object obj;
     int i;
     int nCount;
     IwclOPPClientXEvents_SinkHelper sink;
-    obj = this;
-    System.Threading.Monitor.Enter(obj);
+    System.Threading.Monitor.Enter(this);
     try {
       if (m_aEventSinkHelpers != null) {
         nCount = m_aEventSinkHelpers.Count;
@@ -187,7 +175,7 @@ internal sealed partial class IwclOPPClientXEvents_EventProvider : IwclOPPClient
       }
     }
     finally {
-      System.Threading.Monitor.Exit(obj);
+      System.Threading.Monitor.Exit(this);
     }
   }
 
@@ -195,11 +183,9 @@ internal sealed partial class IwclOPPClientXEvents_EventProvider : IwclOPPClient
   /// Same pattern as OnOBEXProgress; this sink forwards only OBEX connect events.
   /// </summary>
   public void add_OnOBEXConnect(IwclOPPClientXEvents_OnOBEXConnectEventHandler handler) {
-    System.Object obj;
     IwclOPPClientXEvents_SinkHelper sink;
     int cookie;
-    obj = this;
-    System.Threading.Monitor.Enter(obj);
+    System.Threading.Monitor.Enter(this);
     try {
       if (m_ConnectionPoint == null) {
         Init();
@@ -212,17 +198,15 @@ internal sealed partial class IwclOPPClientXEvents_EventProvider : IwclOPPClient
       m_aEventSinkHelpers.Add(sink);
     }
     finally {
-      System.Threading.Monitor.Exit(obj);
+      System.Threading.Monitor.Exit(this);
     }
   }
 
   public void remove_OnOBEXConnect(IwclOPPClientXEvents_OnOBEXConnectEventHandler handler) {
-    System.Object obj;
     int i;
     int nCount;
     IwclOPPClientXEvents_SinkHelper sink;
-    obj = this;
-    System.Threading.Monitor.Enter(obj);
+    System.Threading.Monitor.Enter(this);
     try {
       if (m_aEventSinkHelpers != null) {
         nCount = m_aEventSinkHelpers.Count;
@@ -242,7 +226,7 @@ internal sealed partial class IwclOPPClientXEvents_EventProvider : IwclOPPClient
       }
     }
     finally {
-      System.Threading.Monitor.Exit(obj);
+      System.Threading.Monitor.Exit(this);
     }
   }
 
@@ -250,11 +234,9 @@ internal sealed partial class IwclOPPClientXEvents_EventProvider : IwclOPPClient
   /// Same pattern as OnOBEXProgress; this sink forwards only connect events.
   /// </summary>
   public void add_OnConnect(IwclOPPClientXEvents_OnConnectEventHandler handler) {
-    System.Object obj;
     IwclOPPClientXEvents_SinkHelper sink;
     int cookie;
-    obj = this;
-    System.Threading.Monitor.Enter(obj);
+    System.Threading.Monitor.Enter(this);
     try {
       if (m_ConnectionPoint == null) {
         Init();
@@ -267,17 +249,15 @@ internal sealed partial class IwclOPPClientXEvents_EventProvider : IwclOPPClient
       m_aEventSinkHelpers.Add(sink);
     }
     finally {
-      System.Threading.Monitor.Exit(obj);
+      System.Threading.Monitor.Exit(this);
     }
   }
 
   public void remove_OnConnect(IwclOPPClientXEvents_OnConnectEventHandler handler) {
-    System.Object obj;
     int i;
     int nCount;
     IwclOPPClientXEvents_SinkHelper sink;
-    obj = this;
-    System.Threading.Monitor.Enter(obj);
+    System.Threading.Monitor.Enter(this);
     try {
       if (m_aEventSinkHelpers != null) {
         nCount = m_aEventSinkHelpers.Count;
@@ -297,7 +277,7 @@ internal sealed partial class IwclOPPClientXEvents_EventProvider : IwclOPPClient
       }
     }
     finally {
-      System.Threading.Monitor.Exit(obj);
+      System.Threading.Monitor.Exit(this);
     }
   }
 
@@ -305,11 +285,9 @@ internal sealed partial class IwclOPPClientXEvents_EventProvider : IwclOPPClient
   /// Same pattern as OnOBEXProgress; this sink forwards only disconnect events.
   /// </summary>
   public void add_OnDisconnect(IwclOPPClientXEvents_OnDisconnectEventHandler handler) {
-    System.Object obj;
     IwclOPPClientXEvents_SinkHelper sink;
     int cookie;
-    obj = this;
-    System.Threading.Monitor.Enter(obj);
+    System.Threading.Monitor.Enter(this);
     try {
       if (m_ConnectionPoint == null) {
         Init();
@@ -322,17 +300,15 @@ internal sealed partial class IwclOPPClientXEvents_EventProvider : IwclOPPClient
       m_aEventSinkHelpers.Add(sink);
     }
     finally {
-      System.Threading.Monitor.Exit(obj);
+      System.Threading.Monitor.Exit(this);
     }
   }
 
   public void remove_OnDisconnect(IwclOPPClientXEvents_OnDisconnectEventHandler handler) {
-    System.Object obj;
     int i;
     int nCount;
     IwclOPPClientXEvents_SinkHelper sink;
-    obj = this;
-    System.Threading.Monitor.Enter(obj);
+    System.Threading.Monitor.Enter(this);
     try {
       if (m_aEventSinkHelpers != null) {
         nCount = m_aEventSinkHelpers.Count;
@@ -352,7 +328,7 @@ internal sealed partial class IwclOPPClientXEvents_EventProvider : IwclOPPClient
       }
     }
     finally {
-      System.Threading.Monitor.Exit(obj);
+      System.Threading.Monitor.Exit(this);
     }
   }
 
@@ -360,11 +336,9 @@ internal sealed partial class IwclOPPClientXEvents_EventProvider : IwclOPPClient
   /// Same pattern as OnOBEXProgress; this sink forwards only get-complete events.
   /// </summary>
   public void add_OnOBEXGetComplete(IwclOPPClientXEvents_OnOBEXGetCompleteEventHandler handler) {
-    System.Object obj;
     IwclOPPClientXEvents_SinkHelper sink;
     int cookie;
-    obj = this;
-    System.Threading.Monitor.Enter(obj);
+    System.Threading.Monitor.Enter(this);
     try {
       if (m_ConnectionPoint == null) {
         Init();
@@ -377,17 +351,15 @@ internal sealed partial class IwclOPPClientXEvents_EventProvider : IwclOPPClient
       m_aEventSinkHelpers.Add(sink);
     }
     finally {
-      System.Threading.Monitor.Exit(obj);
+      System.Threading.Monitor.Exit(this);
     }
   }
 
   public void remove_OnOBEXGetComplete(IwclOPPClientXEvents_OnOBEXGetCompleteEventHandler handler) {
-    System.Object obj;
     int i;
     int nCount;
     IwclOPPClientXEvents_SinkHelper sink;
-    obj = this;
-    System.Threading.Monitor.Enter(obj);
+    System.Threading.Monitor.Enter(this);
     try {
       if (m_aEventSinkHelpers != null) {
         nCount = m_aEventSinkHelpers.Count;
@@ -407,7 +379,7 @@ internal sealed partial class IwclOPPClientXEvents_EventProvider : IwclOPPClient
       }
     }
     finally {
-      System.Threading.Monitor.Exit(obj);
+      System.Threading.Monitor.Exit(this);
     }
   }
 
@@ -415,12 +387,10 @@ internal sealed partial class IwclOPPClientXEvents_EventProvider : IwclOPPClient
   /// Every event kind shares this single connection point and a single sink list.
   /// </summary>
   private void Init() {
-    System.Runtime.InteropServices.ComTypes.IConnectionPoint connectionPoint;
-    System.Guid eventsGuid;
-    connectionPoint = null;
+    System.Runtime.InteropServices.ComTypes.IConnectionPoint connectionPoint = null;
     // These bytes are the event interface GUID in System.Guid byte order. If they do not match an
     // interface the COM object exposes, FindConnectionPoint throws.
-    eventsGuid = new System.Guid(new byte []{37, 241, 8, 118, 144, 35, 8, 68, 184, 106, 57, 216, 145, 3, 39, 48});
+    System.Guid eventsGuid = new System.Guid(new byte []{37, 241, 8, 118, 144, 35, 8, 68, 184, 106, 57, 216, 145, 3, 39, 48});
     m_ConnectionPointContainer.FindConnectionPoint(ref eventsGuid, out connectionPoint);
     m_ConnectionPoint = connectionPoint;
     m_aEventSinkHelpers = new System.Collections.ArrayList();

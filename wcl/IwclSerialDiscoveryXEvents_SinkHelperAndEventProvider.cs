@@ -60,12 +60,10 @@ internal sealed partial class IwclSerialDiscoveryXEvents_EventProvider : IwclSer
   /// Creates the sink list together with the connection point, so both are null or both are set.
   /// </summary>
   private void Init() {
-    System.Runtime.InteropServices.ComTypes.IConnectionPoint connectionPoint;
-    System.Guid eventsGuid;
-    connectionPoint = null;
+    System.Runtime.InteropServices.ComTypes.IConnectionPoint connectionPoint = null;
     // GUID of the serial discovery event interface; if it does not match the object,
     // FindConnectionPoint throws.
-    eventsGuid = new System.Guid(new byte []{22, 41, 204, 155, 122, 110, 109, 76, 165, 195, 7, 55, 177, 61, 79, 161});
+    System.Guid eventsGuid = new System.Guid(new byte []{22, 41, 204, 155, 122, 110, 109, 76, 165, 195, 7, 55, 177, 61, 79, 161});
     m_ConnectionPointContainer.FindConnectionPoint(ref eventsGuid, out connectionPoint);
     m_ConnectionPoint = connectionPoint;
     m_aEventSinkHelpers = new System.Collections.ArrayList();
@@ -76,12 +74,10 @@ internal sealed partial class IwclSerialDiscoveryXEvents_EventProvider : IwclSer
   /// add or after a full teardown.
   /// </summary>
   public void add_OnStarted(IwclSerialDiscoveryXEvents_OnStartedEventHandler handler) {
-    System.Object obj;
     IwclSerialDiscoveryXEvents_SinkHelper sink;
     int cookie;
-    obj = this;
     // The lock keeps Init, Advise and the list update atomic against concurrent adds and removes.
-    System.Threading.Monitor.Enter(obj);
+    System.Threading.Monitor.Enter(this);
     try {
       if (m_ConnectionPoint == null) {
         Init();
@@ -94,7 +90,7 @@ internal sealed partial class IwclSerialDiscoveryXEvents_EventProvider : IwclSer
       m_aEventSinkHelpers.Add(sink);
     }
     finally {
-      System.Threading.Monitor.Exit(obj);
+      System.Threading.Monitor.Exit(this);
     }
   }
 
@@ -103,12 +99,10 @@ internal sealed partial class IwclSerialDiscoveryXEvents_EventProvider : IwclSer
   /// teardown, are ignored.
   /// </summary>
   public void remove_OnStarted(IwclSerialDiscoveryXEvents_OnStartedEventHandler handler) {
-    System.Object obj;
     int i;
     int nCount;
     IwclSerialDiscoveryXEvents_SinkHelper sink;
-    obj = this;
-    System.Threading.Monitor.Enter(obj);
+    System.Threading.Monitor.Enter(this);
     try {
       if (m_aEventSinkHelpers != null) {
         // nCount is taken before RemoveAt, so nCount <= 1 means this removal emptied the list.
@@ -132,7 +126,7 @@ internal sealed partial class IwclSerialDiscoveryXEvents_EventProvider : IwclSer
       }
     }
     finally {
-      System.Threading.Monitor.Exit(obj);
+      System.Threading.Monitor.Exit(this);
     }
   }
 
@@ -140,11 +134,9 @@ internal sealed partial class IwclSerialDiscoveryXEvents_EventProvider : IwclSer
   /// Same pattern as OnStarted; this sink forwards only stop events.
   /// </summary>
   public void add_OnStopped(IwclSerialDiscoveryXEvents_OnStoppedEventHandler handler) {
-    System.Object obj;
     IwclSerialDiscoveryXEvents_SinkHelper sink;
     int cookie;
-    obj = this;
-    System.Threading.Monitor.Enter(obj);
+    System.Threading.Monitor.Enter(this);
     try {
       if (m_ConnectionPoint == null) {
         Init();
@@ -157,17 +149,15 @@ internal sealed partial class IwclSerialDiscoveryXEvents_EventProvider : IwclSer
       m_aEventSinkHelpers.Add(sink);
     }
     finally {
-      System.Threading.Monitor.Exit(obj);
+      System.Threading.Monitor.Exit(this);
     }
   }
 
   public void remove_OnStopped(IwclSerialDiscoveryXEvents_OnStoppedEventHandler handler) {
-    System.Object obj;
     int i;
     int nCount;
     IwclSerialDiscoveryXEvents_SinkHelper sink;
-    obj = this;
-    System.Threading.Monitor.Enter(obj);
+    System.Threading.Monitor.Enter(this);
     try {
       if (m_aEventSinkHelpers != null) {
         nCount = m_aEventSinkHelpers.Count;
@@ -187,7 +177,7 @@ internal sealed partial class IwclSerialDiscoveryXEvents_EventProvider : IwclSer
       }
     }
     finally {
-      System.Threading.Monitor.Exit(obj);
+      System.Threading.Monitor.Exit(this);
     }
   }
 
@@ -195,11 +185,9 @@ internal sealed partial class IwclSerialDiscoveryXEvents_EventProvider : IwclSer
   /// Same pattern as OnStarted; this sink forwards only device-found events.
   /// </summary>
   public void add_OnDeviceFound(IwclSerialDiscoveryXEvents_OnDeviceFoundEventHandler handler) {
-    System.Object obj;
     IwclSerialDiscoveryXEvents_SinkHelper sink;
     int cookie;
-    obj = this;
-    System.Threading.Monitor.Enter(obj);
+    System.Threading.Monitor.Enter(this);
     try {
       if (m_ConnectionPoint == null) {
         Init();
@@ -212,17 +200,15 @@ internal sealed partial class IwclSerialDiscoveryXEvents_EventProvider : IwclSer
       m_aEventSinkHelpers.Add(sink);
     }
     finally {
-      System.Threading.Monitor.Exit(obj);
+      System.Threading.Monitor.Exit(this);
     }
   }
 
   public void remove_OnDeviceFound(IwclSerialDiscoveryXEvents_OnDeviceFoundEventHandler handler) {
-    System.Object obj;
     int i;
     int nCount;
     IwclSerialDiscoveryXEvents_SinkHelper sink;
-    obj = this;
-    System.Threading.Monitor.Enter(obj);
+    System.Threading.Monitor.Enter(this);
     try {
       if (m_aEventSinkHelpers != null) {
         nCount = m_aEventSinkHelpers.Count;
@@ -242,7 +228,7 @@ internal sealed partial class IwclSerialDiscoveryXEvents_EventProvider : IwclSer
       }
     }
     finally {
-      System.Threading.Monitor.Exit(obj);
+      System.Threading.Monitor.Exit(this);
     }
   }
 
@@ -250,11 +236,9 @@ internal sealed partial class IwclSerialDiscoveryXEvents_EventProvider : IwclSer
   /// Same pattern as OnStarted; this sink forwards only device-lost events.
   /// </summary>
   public void add_OnDeviceLost(IwclSerialDiscoveryXEvents_OnDeviceLostEventHandler handler) {
-    System.Object obj;
     IwclSerialDiscoveryXEvents_SinkHelper sink;
     int cookie;
-    obj = this;
-    System.Threading.Monitor.Enter(obj);
+    System.Threading.Monitor.Enter(this);
     try {
       if (m_ConnectionPoint == null) {
         Init();
@@ -267,17 +251,15 @@ internal sealed partial class IwclSerialDiscoveryXEvents_EventProvider : IwclSer
       m_aEventSinkHelpers.Add(sink);
     }
     finally {
-      System.Threading.Monitor.Exit(obj);
+      System.Threading.Monitor.Exit(this);
     }
   }
 
   public void remove_OnDeviceLost(IwclSerialDiscoveryXEvents_OnDeviceLostEventHandler handler) {
-    System.Object obj;
     int i;
     int nCount;
     IwclSerialDiscoveryXEvents_SinkHelper sink;
-    obj = this;
-    System.Threading.Monitor.Enter(obj);
+    System.Threading.Monitor.Enter(this);
     try {
       if (m_aEventSinkHelpers != null) {
         nCount = m_aEventSinkHelpers.Count;
@@ -297,7 +279,7 @@ internal sealed partial class IwclSerialDiscoveryXEvents_EventProvider : IwclSer
       }
     }
     finally {
-      System.Threading.Monitor.Exit(obj);
+      System.Threading.Monitor.Exit(this);
     }
   }
 

@@ -19,12 +19,10 @@ public sealed class IwclVirtualCOMPortXEvents_SinkHelper : IwclVirtualCOMPortXEv
 
 internal sealed partial class IwclVirtualCOMPortXEvents_EventProvider : IwclVirtualCOMPortXEvents_Event, System.IDisposable {
   private void Init() {
-    System.Runtime.InteropServices.ComTypes.IConnectionPoint connectionPoint;
-    System.Guid eventsGuid;
-    connectionPoint = null;
+    System.Runtime.InteropServices.ComTypes.IConnectionPoint connectionPoint = null;
     // GUID of the virtual COM port event interface; it must match the object, or
     // FindConnectionPoint throws.
-    eventsGuid = new System.Guid(new byte []{126, 221, 140, 164, 16, 96, 226, 68, 155, 189, 154, 213, 187, 176, 194, 124});
+    System.Guid eventsGuid = new System.Guid(new byte []{126, 221, 140, 164, 16, 96, 226, 68, 155, 189, 154, 213, 187, 176, 194, 124});
     m_ConnectionPointContainer.FindConnectionPoint(ref eventsGuid, out connectionPoint);
     m_ConnectionPoint = connectionPoint;
     m_aEventSinkHelpers = new System.Collections.ArrayList();
